@@ -104,7 +104,7 @@ Partial Public Class frmLuckyDays
         ' too; otherwise End stops the whole application at once.
         If objStreamReader.EndOfStream = True Then
             'we have reached the EOF without finding the correct date so we know
-            If Day(strEphFName) = 31 And Month(strEphFName) = 12 Then               'try the next year and see
+            If DateAndTime.Day(strEphFName) = 31 And Month(strEphFName) = 12 Then               'try the next year and see
                 RBuf2 = RBuf
 
             Else
@@ -185,12 +185,12 @@ Partial Public Class frmLuckyDays
             RBuf2 = objStreamReader.ReadLine
 
             If objStreamReader.EndOfStream = True Then                  'most times
-                ' At end of file the digit before ".N" is raised by one, so ...\2005.N is followed
-                ' by ...\2006.N.
+                ' At end of file the year before ".N" is raised by one, so ...\2009.N is followed
+                ' by ...\2010.N.
                 atc = strMonthDayYear
                 objStreamReader.Close()
                 'logically not massive.  ensures ephemeris files kept within one year
-                strMonthDayYear = Strings.Left(atc, atc.Length - 3) + Trim(Str(Int(CDbl(Mid(atc, atc.Length - 2, 1))) + 1)) + ".N"
+                strMonthDayYear = Strings.Left(atc, atc.Length - 6) + Trim(Str(Int(CDbl(Mid(atc, atc.Length - 5, 4))) + 1)) + ".N"
 
                 '---------------------------ephmeris file gets incremented here--------------------------------
 

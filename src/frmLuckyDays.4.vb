@@ -92,7 +92,7 @@ Partial Public Class frmLuckyDays
         ' because the next day lies in the following year's file. Anything else is treated as a
         ' date-format mismatch, and End quits the application.
         If objStreamReader.EndOfStream = True Then
-            If Day(CDate(BDayDate)) = 31 And Month(CDate(BDayDate)) = 12 Then
+            If DateAndTime.Day(CDate(BDayDate)) = 31 And Month(CDate(BDayDate)) = 12 Then
                 EndDegreesP = StartDegreesP
             Else
                 MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" & vbCrLf & "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf)

@@ -66,18 +66,18 @@ Partial Public Class frmLuckyDays
 		' and year. 7 March 2024 gives "03/07/24".
 		Select Case Month(dtDateFrom)
 			Case Is < 10
-				Select Case Day(dtDateFrom)
+				Select Case VB.Day(dtDateFrom)
 					Case Is < 10
-						CharDate = "0" & Month(dtDateFrom) & "/0" & Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
+						CharDate = "0" & Month(dtDateFrom) & "/0" & VB.Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
 					Case Else
-						CharDate = "0" & Month(dtDateFrom) & "/" & Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
+						CharDate = "0" & Month(dtDateFrom) & "/" & VB.Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
 				End Select
 			Case Else
-				Select Case Day(dtDateFrom)
+				Select Case VB.Day(dtDateFrom)
 					Case Is < 10
-						CharDate = Month(dtDateFrom) & "/0" & Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
+						CharDate = Month(dtDateFrom) & "/0" & VB.Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
 					Case Else
-						CharDate = Month(dtDateFrom) & "/" & Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
+						CharDate = Month(dtDateFrom) & "/" & VB.Day(dtDateFrom) & "/" & VB.Right(Year(dtDateFrom), 2)
 				End Select
 		End Select
 		Century = VB.Left(Year(dtDateFrom), 2)

@@ -29,8 +29,6 @@ Partial Public Class frmLuckyDays
     ''' These counters are Short and hold only -32768 to 32767. With VB's default integer overflow
     ''' checking, an assignment past that range raises OverflowException instead of wrapping.
     ''' </summary>
-    Private MaxRows As Short
-    Private MaxDays As Short
     Private MiddleLine As Short
     Private GoodCount As Short
     Private BadCount As Short

@@ -18,7 +18,7 @@ Module modLuckyDays
         ' reported here. Any such error ends the application.
         AddHandler Application.ThreadException, AddressOf Application_ThreadException
 
-        _mainForm = New frmLuckyDays
+        _mainForm = frmLuckyDays
         Application.Run(_mainForm)
     End Sub
 
@@ -28,10 +28,6 @@ Module modLuckyDays
         Application.Exit()
     End Sub
 
-    ''' <summary>
-    ''' Fills lpPoint with the cursor position in screen coordinates and returns nonzero on success.
-    ''' </summary>
-    Public Declare Function GetCursorPos Lib "user32" (ByRef lpPoint As POINTAPI) As Integer
 
 
     '
