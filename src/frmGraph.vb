@@ -163,17 +163,17 @@ Public Class frmGraph
         '================== Calculate the Bounds of the screen area
         If Simple Then
             If mGraphics = True Then
-                ' The whole screen size is passed, but the capture starts 50,30 pixels inside the
-                ' form's corner and only the bitmap's 978x528 pixels are kept.
+                ' Only the bitmap's size is copied (a block past the screen's edge fails under X11): the
+                ' capture starts 50,30 pixels inside the form's corner and keeps 978x528 pixels.
                 bmGraph = New Bitmap(978, 528, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
                 Dim grGraph As Graphics = Graphics.FromImage(bmGraph)
                 grGraph.CopyFromScreen(Me.Location.X + 50, Me.Location.Y + 30, 0, 0, _
-                                       Screen.PrimaryScreen.Bounds.Size, CopyPixelOperation.SourceCopy)
+                                       bmGraph.Size, CopyPixelOperation.SourceCopy)
             Else
                 bmGraph = New Bitmap(630, 692, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
                 Dim grGraph As Graphics = Graphics.FromImage(bmGraph)
                 grGraph.CopyFromScreen(Me.Location.X + 45, Me.Location.Y + 30, 0, 0, _
-                                       Screen.PrimaryScreen.Bounds.Size, CopyPixelOperation.SourceCopy)
+                                       bmGraph.Size, CopyPixelOperation.SourceCopy)
             End If
         End If
 

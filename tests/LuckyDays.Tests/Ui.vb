@@ -14,8 +14,6 @@ Friend Module Ui
         Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "luckydays-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(home)
         Environment.SetEnvironmentVariable("HOME", home)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Nothing)
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
         Dim ready As New ManualResetEvent(False)
         Dim c As Control = Nothing
         Dim t As New Thread(Sub()
@@ -44,36 +42,70 @@ Friend Module Ui
         If err IsNot Nothing Then Throw New Exception(err.ToString())
     End Sub
 
-    ''' <summary>The main window as Main starts it, new after settings were kept on disk.</summary>
+    ''' <summary>
+    ''' Closes every window and shows the main window as Main does: with settings from scratch,
+    ''' or as the last run left them on disk.
+    ''' </summary>
     Function Start(Optional fresh As Boolean = True) As frmLuckyDays
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f IsNot Host Then f.Dispose()
+            f.Dispose()
         Next
         Global.LuckyDays.My.MyProject.Forms.frmLuckyDays = Nothing
         Global.LuckyDays.My.MyProject.Forms.frmMsg = Nothing
-        If fresh Then Global.LuckyDays.My.MySettings.Default.Reset() Else Global.LuckyDays.My.MySettings.Default.Reload()
+        If fresh Then Settings.Reset() Else Settings.Reload()
         Dim main As frmLuckyDays = Global.LuckyDays.My.MyProject.Forms.frmLuckyDays
         main.Show()
         Return main
     End Function
 
+    ReadOnly Property Settings As Global.LuckyDays.My.MySettings
+        Get
+            Return Global.LuckyDays.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>The main window with the report date set.</summary>
+    Function StartAt(day As Integer, month As Integer, year As Integer) As frmLuckyDays
+        Dim main As frmLuckyDays = Start()
+        main.cboDay.SelectedIndex = day - 1
+        main.cboMonth.SelectedIndex = month - 1
+        main.cboYear.SelectedIndex = year - 1920
+        Return main
+    End Function
+
+    ''' <summary>The newest open window of a kind.</summary>
     Function Open(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Last()
     End Function
+
+    ''' <summary>Raises a click on a control whose handler the program wires with Handles.</summary>
+    Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>
     ''' Runs work, answering each message box it shows with answer; returns the messages' texts.
     ''' </summary>
     Function Answering(answer As DialogResult, work As Action) As String
         Dim seen As String = ""
+        WhileModal(Function(f As Form)
+                       If f.GetType().Name <> "MessageBoxForm" Then Return False
+                       seen &= CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) & vbLf
+                       f.DialogResult = answer
+                       Return True
+                   End Function, work)
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Runs work; while it waits in a modal window, handler is offered each open window and
+    ''' returns True once it has dealt with one.
+    ''' </summary>
+    Sub WhileModal(handler As Func(Of Form, Boolean), work As Action)
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms
-                                    If f.GetType().Name = "MessageBoxForm" Then
-                                        seen &= CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) & vbLf
-                                        f.DialogResult = answer
-                                        Exit For
-                                    End If
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If handler(f) Then Exit For
                                 Next
                             End Sub
         tm.Start()
@@ -82,6 +114,37 @@ Friend Module Ui
         Finally
             tm.Stop()
         End Try
-        Return seen
+    End Sub
+
+    ''' <summary>Runs work and answers the save dialog it opens with path, as a person types it.</summary>
+    Sub SavingTo(path As String, work As Action)
+        Dim field = Function(name As String, o As Object) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+        WhileModal(Function(f As Form)
+                       Dim owner As FieldInfo = f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)
+                       If owner Is Nothing OrElse Not TypeOf owner.GetValue(f) Is FileDialog Then Return False
+                       CType(field("fileNameComboBox", owner.GetValue(f)), ComboBox).Text = path
+                       CType(field("openSaveButton", owner.GetValue(f)), Button).PerformClick()
+                       Return True
+                   End Function, work)
+    End Sub
+
+    ''' <summary>Runs work and returns the PDF the printer stand-in then writes into ~/PDF.</summary>
+    Function NewPdf(work As Action) As String
+        Dim home As String = IO.File.ReadAllLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(p) p(0) = Environment.UserName)(5)
+        Dim dir As String = IO.Path.Combine(home, "PDF")
+        IO.Directory.CreateDirectory(dir)
+        Dim before As String() = IO.Directory.GetFiles(dir, "*.pdf")
+        work()
+        For i As Integer = 1 To 100
+            Dim made As String = IO.Directory.GetFiles(dir, "*.pdf").Except(before).FirstOrDefault()
+            If made IsNot Nothing Then Return made
+            Thread.Sleep(200)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>One day's column of GraphArr.</summary>
+    Function Column(day As Integer) As String()
+        Return Enumerable.Range(0, MaxRows + 1).Select(Function(r) CStr(GraphArr(r, day))).ToArray()
     End Function
 End Module

@@ -1,0 +1,244 @@
+''' <summary>One test for each job the program does, through its windows as Main joins them.</summary>
+Public Class JobTests
+
+    <Fact>
+    Sub StartShowsSeededPeopleInTrialMode()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   Assert.Equal({"Donald Trump", "Vladimir Putin"}, main.cboName.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray())
+                   Assert.Equal("14 Jun 1946", main.cboBirthDay.Text & " " & main.cboBirthMonth.Text & " " & main.cboBirthYear.Text)
+                   Assert.Equal("10:54 AM 73 48 West", main.cboBirthHours.Text & ":" & main.cboBirthMinutes.Text & " " & main.cboBirthAMPM.Text & " " & main.cboBirthLongitudeDegrees.Text & " " & main.cboBirthLongitudeMinutes.Text & " " & main.cboBirthEastWest.Text)
+                   Assert.True(main.btnRegister.Visible)
+                   Assert.Equal(" Unlock", main.lblRegisterClose.Text)
+                   Assert.Equal("2017", CStr(main.cboYear.Items(main.cboYear.Items.Count - 1)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub PeopleAreAddedSavedListedAfterARestartAndDeleted()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   main.btnNew.PerformClick()
+                   Dim addName = Ui.Open(Of frmNew)()
+                   Assert.Contains("Please enter the name", Ui.Answering(DialogResult.OK, Sub() addName.cmdOK.PerformClick()))
+                   Assert.Equal(2, main.cboName.Items.Count)
+                   addName.txtName.Text = "Ada Test"
+                   addName.cmdOK.PerformClick()
+                   Assert.Equal("Ada Test", main.cboName.Text)
+                   main.cboBirthYear.SelectedIndex = 1980 - 1920
+                   Ui.Answering(DialogResult.No, Sub() main.btnSave.PerformClick())
+                   Assert.Contains("Ada Test|1/1/1980|", Ui.Settings.Users)
+
+                   main = Ui.Start(fresh:=False)
+                   Assert.Contains("Ada Test", main.cboName.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+                   main.cboName.SelectedIndex = 2
+                   Assert.Equal("1980", main.cboBirthYear.Text)
+                   Ui.Answering(DialogResult.OK, Sub() main.btnDelete.PerformClick())
+                   Assert.DoesNotContain("Ada Test", Ui.Settings.Users)
+
+                   ' A new unsaved person is offered for saving when the window closes.
+                   main.btnNew.PerformClick()
+                   Ui.Open(Of frmNew)().txtName.Text = "Bea Test"
+                   Ui.Open(Of frmNew)().cmdOK.PerformClick()
+                   Assert.Contains("save this person", Ui.Answering(DialogResult.No, Sub() main.Close()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub MapSetsTheBirthLongitudeWhereItIsClicked()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   Click(main.Image3)
+                   Dim map = Ui.Open(Of frmMap)()
+                   ' 291 pixels east of the map's zero meridian is 90.79 degrees East.
+                   Cursor.Position = New Point(map.Left + map.Picture1.Left + 554 + 291, map.Top + map.Picture1.Top + 200)
+                   Dim e As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
+                   GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(map.Picture1, {e})
+                   Assert.Equal(" 90E48", map.lblLongitude.Text)
+                   GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(map.Picture1, {e})
+                   Assert.Equal("90 48 East", main.cboBirthLongitudeDegrees.Text & " " & main.cboBirthLongitudeMinutes.Text & " " & main.cboBirthEastWest.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub LuckyDaysReportMarksTheBeakDay()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.btnOK.PerformClick()
+                   Dim results = Ui.Open(Of frmResults)()
+                   Assert.Equal("Lucky Days Report", results.Text)
+                   ' Uranus trines natal Venus all through early March 2010 (rows 6-8, Uranus above the line).
+                   Assert.Equal("URtVE", GraphArr(6, 1))
+                   ' 14 March ends Venus square Mercury; on the 15th the good transits go on alone.
+                   Assert.Equal("VEsME", GraphArr(37, 14))
+                   Assert.Equal({"$$$$$", "$--->"}, {GraphArr(58, 15), GraphArr(59, 15)})
+                   Assert.Equal("Lucky", GraphArr(59, 16))
+                   Assert.Contains(" 03/13 03/14 03/15", results.txtResults.Text)
+                   Assert.Contains(" ..... ..... $---> Lucky", results.txtResults.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub FullTransitsReportListsEveryTransitInOrb()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.cmdTransits.PerformClick()
+                   Assert.Equal("Full Transits Report", Ui.Open(Of frmResults)().Text)
+                   ' Neptune opposite natal Mars, below the line in Neptune's rows.
+                   Assert.Equal("NEoMA", GraphArr(52, 1))
+                   Assert.Contains("NEoMA NEoMA", Ui.Open(Of frmResults)().txtResults.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ProgressedPlanetsStartAtBirthWithADayForAYear()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   main.cmdProgressions.PerformClick()
+                   Dim results = Ui.Open(Of frmResults)()
+                   Assert.Equal("Progressed Planets Report", results.Text)
+                   Assert.Contains("Progressed Planets for Donald Trump from JUN 14, 1946", results.txtResults.Text)
+                   Assert.Equal("SUcSU", GraphArr(24, 1))
+                   Assert.Contains(" Age 03   SU*MA   Good fortune : Work, physical activites, sports, machinery, men", results.txtResults.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ProgressedMoonListsDatedAspects()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   main.optProgressedMoon.Checked = True
+                   main.btnOK.PerformClick()
+                   Dim results = Ui.Open(Of frmResults)()
+                   Assert.Equal("Progressed Moon Report", results.Text)
+                   Assert.Contains(" Opposite Sun        07/05/1946   Difficulties : Personal issues", results.txtResults.Text)
+                   Assert.Contains(" Trine    Mars       11/10/1946   Good fortune : Work", results.txtResults.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub DailyChartComparesThePlanetsOfTheStartMoment()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.optDaily.Checked = True
+                   Assert.True(main.btnOK2.Visible)
+                   main.cboBirthDay.SelectedIndex = 0
+                   main.cboBirthMonth.SelectedIndex = 2
+                   main.cboBirthYear.SelectedIndex = 2010 - 1920
+                   main.btnOK2.PerformClick()
+                   Assert.Equal("Daily Chart Report", Ui.Open(Of frmResults)().Text)
+                   ' Jupiter was conjunct the Sun on 1 March 2010 and Mars opposite Mercury.
+                   Assert.Equal({"JUcSU", "MAoME"}, {GraphArr(12, 1), GraphArr(40, 1)})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub SolarArcMovesTheNatalChartADegreeAYear()
+        Ui.Run(Sub()
+                   Dim main = Ui.Start()
+                   Click(main.lblYour)
+                   Dim results = Ui.Open(Of frmResults)()
+                   Assert.Equal("Solar Arc Report", results.Text)
+                   ' At birth each planet is on itself; four degrees on, the Sun is sextile natal Mars.
+                   Assert.Equal("SUcSU", GraphArr(24, 1))
+                   Assert.Equal("SU*MA", GraphArr(24, 5))
+                   Assert.Equal("P", mProgressionReport)
+               End Sub)
+    End Sub
+End Class
+
+''' <summary>The windows around the reports: results, report view, graph and calendar.</summary>
+Public Class ReportWindowTests
+
+    <Fact>
+    Sub ExplainShowsTheReadingsOfTheChosenDaysTransits()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.btnOK.PerformClick()
+                   Dim results = Ui.Open(Of frmResults)()
+                   results.cboMonth.SelectedIndex = 0
+                   results.cboDay.SelectedIndex = 14
+                   results.btnInterpret.PerformClick()
+                   Dim text As String = Ui.Open(Of frmComment)().txtComment.Text
+                   Assert.Contains("Your Stars for Mar 15, 2010", text)
+                   Dim lines As String() = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "transits.txt"))
+                   Dim titles As New List(Of String)
+                   For i As Integer = 1 To lines.Length - 2 Step 3
+                       If text.Contains(lines(i).TrimEnd(":"c) & vbCrLf) Then
+                           titles.Add(lines(i))
+                           Assert.Contains(lines(i + 1), text)
+                       End If
+                   Next
+                   ' 15 March holds Uranus, Mercury and Sun trine Venus and Venus trine Pluto.
+                   Assert.Equal({"URtVE", "VEtPL", "MEtVE", "SUtVE"}, Ui.Column(15).Take(27).Where(Function(c) c <> "....."))
+                   Assert.Equal({"Mercury trine Venus:", "Sun trine Venus:", "Uranus trine Venus:", "Venus trine Pluto:"}, titles.OrderBy(Function(t) t))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ResultsHelpDescribesThePlanetsAndAspects()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.btnOK.PerformClick()
+                   Ui.Open(Of frmResults)().btnExplain.PerformClick()
+                   Assert.Contains("Venus (VE): love, money", Ui.Open(Of frmInfluences)().txtInfluences.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ReportViewSavesTheReportAndPrintsIt()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.btnOK.PerformClick()
+                   Ui.Open(Of frmResults)().btnPrint.PerformClick()
+                   Dim view = Ui.Open(Of frmOutput)()
+                   Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+                   Ui.SavingTo(path, Sub() view.btnSave.PerformClick())
+                   Dim saved As String = IO.File.ReadAllText(path)
+                   Assert.StartsWith((txtHeading & txtBlock).Replace(vbCr, ""), saved.Replace(vbCr, ""))
+                   Assert.Contains("$--->", saved)
+                   Assert.Contains("Planets: SU Sun", saved)
+                   Assert.NotNull(Ui.NewPdf(Sub() view.btnPrint.PerformClick()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub GraphDrawsEachCodeInItsRowAndDayAndPrints()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.optGraphics.Checked = True
+                   main.btnOK.PerformClick()
+                   Dim graph = Ui.Open(Of frmGraph)()
+                   Dim bmp As New Bitmap(graph.ClientSize.Width, graph.ClientSize.Height)
+                   graph.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                   ' Cell (row r, day c) is at x = 50 + (c - 1) * 53, y = 24 + 7 * r.
+                   Assert.Equal("URtVE", GraphArr(6, 1))
+                   Assert.Equal(Color.PaleGreen.ToArgb(), bmp.GetPixel(52, 24 + 7 * 6 + 1).ToArgb())
+                   Assert.Equal(".....", GraphArr(9, 1))
+                   Assert.NotEqual(Color.PaleGreen.ToArgb(), bmp.GetPixel(52, 24 + 7 * 9 + 1).ToArgb())
+                   Assert.Equal("VEsME", GraphArr(37, 14))
+                   Assert.Equal(Color.LightPink.ToArgb(), bmp.GetPixel(50 + 13 * 53 + 2, 24 + 7 * 37 + 1).ToArgb())
+                   Assert.NotNull(Ui.NewPdf(Sub() graph.btnPrint.PerformClick()))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub CalendarBlocksLuckyDaysInBlueAndSavesThePicture()
+        Ui.Run(Sub()
+                   Dim main = Ui.StartAt(1, 3, 2010)
+                   main.chkSimplified.Checked = True
+                   main.btnOK.PerformClick()
+                   Dim calendar = Ui.Open(Of frmGraph)()
+                   Dim bmp As New Bitmap(calendar.ClientSize.Width, calendar.ClientSize.Height)
+                   calendar.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                   ' March 2010 starts on a Monday: day d is in week (d + 0) \ 7, column (d + 0) Mod 7.
+                   Assert.Equal("$", SimpleArr(15))
+                   Assert.Equal(Color.RoyalBlue.ToArgb(), bmp.GetPixel(45 + (15 Mod 7) * 43 + 20, 50 + 34 + (15 \ 7) * 47 + 23).ToArgb())
+                   Assert.Equal("", SimpleArr(18))
+                   Assert.NotEqual(Color.RoyalBlue.ToArgb(), bmp.GetPixel(45 + (18 Mod 7) * 43 + 20, 50 + 34 + (18 \ 7) * 47 + 23).ToArgb())
+                   Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".gif")
+                   Ui.SavingTo(path, Sub() calendar.btnSave.PerformClick())
+                   Assert.Equal(New Size(630, 692), Image.FromFile(path).Size)
+               End Sub)
+    End Sub
+End Class
