@@ -234,7 +234,7 @@ Partial Public Class frmLuckyDays
 
                     ' In the Lucky report a slow transit keeps its square only for Saturn to the
                     ' listed natal planets; otherwise it is blanked.
-                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "SQ" Else : If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "SQ" Else : strAspect = "  "
+                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "SQ" Else If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "SQ" Else strAspect = "  "
 
                 Else
                     ' The empty Then leaves strAspect as it was for Venus to Jupiter.
@@ -266,7 +266,7 @@ Partial Public Class frmLuckyDays
             If SettingsArr(4) = 1 Then
                 If DegreeDiff < 180 Then OffExact = 180 - DegreeDiff Else OffExact = DegreeDiff - 180
                 If strTPlanet = "JUP" Or strTPlanet = "SAT" Or strTPlanet = "URA" Or strTPlanet = "NEP" Or strTPlanet = "PLU" Then
-                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "OP" Else : If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "OP" Else : strAspect = "  " 'MOVED JUPITER OPPOSITION TO LUCKY DAYS REPORT ONLY
+                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "OP" Else If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "OP" Else strAspect = "  " 'MOVED JUPITER OPPOSITION TO LUCKY DAYS REPORT ONLY
                 Else
                     If strTPlanet = "VEN" And (strNPlanet = "JUP" Or strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "MER") Then Else strAspect = "OP"
                 End If
@@ -297,7 +297,7 @@ Partial Public Class frmLuckyDays
             If SettingsArr(3) = 1 Then
                 If DegreeDiff < 270 Then OffExact = 270 - DegreeDiff Else OffExact = DegreeDiff - 270
                 If strTPlanet = "JUP" Or strTPlanet = "SAT" Or strTPlanet = "URA" Or strTPlanet = "NEP" Or strTPlanet = "PLU" Then
-                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "SQ" Else : If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "MER" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "SQ" Else : strAspect = "  "
+                    If mFullOrLucky = "F" Or mFullOrLucky = "D" Then strAspect = "SQ" Else If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "MER" Or strNPlanet = "VEN" Or strNPlanet = "MAR" Or strNPlanet = "JUP") Then strAspect = "SQ" Else strAspect = "  "
                 Else
                     If strTPlanet = "VEN" And (strNPlanet = "JUP" Or strNPlanet = "SUN" Or strNPlanet = "MOO" Or strNPlanet = "MER") Then Else strAspect = "SQ"
                 End If
@@ -324,7 +324,7 @@ Partial Public Class frmLuckyDays
 
                     'Conjunct is special as no consistent pattern
                     If SettingsArr(2) = 1 Then
-                        If DegreeDiff < Orb Then OffExact = DegreeDiff Else : If DegreeDiff < 360 Then OffExact = 360 - DegreeDiff Else OffExact = DegreeDiff
+                        If DegreeDiff < Orb Then OffExact = DegreeDiff Else If DegreeDiff < 360 Then OffExact = 360 - DegreeDiff Else OffExact = DegreeDiff
 
                         ' In the Lucky report Moon, Uranus, Neptune and Pluto conjunctions are
                         ' blanked, and a Saturn conjunction survives only to Sun or Venus.
@@ -332,7 +332,7 @@ Partial Public Class frmLuckyDays
                             Or strTPlanet = "SUN" Or strTPlanet = "MER" Or strTPlanet = "VEN" _
                             Or strTPlanet = "MAR" Or strTPlanet = "JUP" Then
                             strAspect = "CO"
-                        Else : If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "VEN") Then strAspect = "CO" Else : strAspect = "  "
+                        Else : If strTPlanet = "SAT" And (strNPlanet = "SUN" Or strNPlanet = "VEN") Then strAspect = "CO" Else strAspect = "  "
                         End If
                     End If
                 Else

@@ -237,6 +237,7 @@ Public Class ReportWindowTests
                    Assert.Equal("", SimpleArr(18))
                    Assert.NotEqual(Color.RoyalBlue.ToArgb(), bmp.GetPixel(45 + (18 Mod 7) * 43 + 20, 50 + 34 + (18 \ 7) * 47 + 23).ToArgb())
                    Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".gif")
+                   calendar.Location = Point.Empty
                    Ui.SavingTo(path, Sub() calendar.btnSave.PerformClick())
                    Assert.Equal(New Size(630, 692), Image.FromFile(path).Size)
                End Sub)
