@@ -147,7 +147,9 @@ Partial Public Class frmLuckyDays
             strReport = "Lucky Days"
         End If
         txtHeading = vbCrLf & " " & strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strDateTo) & vbCrLf & vbCrLf
-        txtGraphHeading = Space(25) & UCase(strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strGraphicDateTo))
+        ' The graph shows 18 days, the calendar the whole window.
+        If mGraphics Then strLine = strGraphicDateTo Else strLine = strDateTo
+        txtGraphHeading = Space(25) & UCase(strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strLine))
 
         ' Twelve days a band, printing the date line and every row that holds something.
         txtBlock = ""

@@ -4,16 +4,13 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the program's forms on one thread with a message loop, as the program does, with HOME
-''' in a new folder so settings and the registry start empty (trial mode).
+''' Runs the program's forms on one thread with a message loop, as the program does. The test
+''' command gives the run a HOME of its own, so settings and the registry start empty (trial mode).
 ''' </summary>
 Friend Module Ui
     Private Host As Control
 
     Sub New()
-        Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "luckydays-" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(home)
-        Environment.SetEnvironmentVariable("HOME", home)
         Dim ready As New ManualResetEvent(False)
         Dim c As Control = Nothing
         Dim t As New Thread(Sub()
