@@ -51,7 +51,8 @@ Friend Module Ui
         Global.LuckyDays.My.MyProject.Forms.frmMsg = Nothing
         If fresh Then Settings.Reset() Else Settings.Reload()
         Dim main As frmLuckyDays = Global.LuckyDays.My.MyProject.Forms.frmLuckyDays
-        main.Show()
+        ' Birthday and season's greetings are answered.
+        Answering(DialogResult.OK, Sub() main.Show())
         Return main
     End Function
 
