@@ -8,34 +8,39 @@ Imports System.Threading
 ''' command gives the run a HOME of its own, so settings and the registry start empty (trial mode).
 ''' </summary>
 Friend Module Ui
-    Private Host As Control
+    ' Work for the forms' thread, which takes it on a timer tick, so a missed wake-up of its
+    ' message loop cannot leave a test waiting.
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
 
     Sub New()
-        Dim ready As New ManualResetEvent(False)
-        Dim c As Control = Nothing
         Dim t As New Thread(Sub()
-                                c = New Control()
-                                Dim h As IntPtr = c.Handle
-                                ready.Set()
+                                Dim tm As New System.Windows.Forms.Timer With {.Interval = 20}
+                                AddHandler tm.Tick, Sub()
+                                                        Dim a As Action = Nothing
+                                                        If Work.TryTake(a) Then a()
+                                                    End Sub
+                                tm.Start()
                                 Application.Run()
                             End Sub)
         t.IsBackground = True
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        ready.WaitOne()
-        Host = c
     End Sub
 
     ''' <summary>Runs work on the forms' thread and rethrows what it throws.</summary>
-    Sub Run(work As Action)
+    Sub Run(action As Action)
         Dim err As Exception = Nothing
-        Host.Invoke(Sub()
-                        Try
-                            work()
-                        Catch ex As Exception
-                            err = ex
-                        End Try
-                    End Sub)
+        Dim done As New ManualResetEvent(False)
+        Work.Add(Sub()
+                     Try
+                         action()
+                     Catch ex As Exception
+                         err = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.WaitOne()
         If err IsNot Nothing Then Throw New Exception(err.ToString())
     End Sub
 
