@@ -258,7 +258,7 @@ Public Class frmGraph
                     End If
                 Next
             Next
-            If ShowKey Then g.DrawString(txtKey, f, Brushes.Black, New RectangleF(45, 374, 301, 130))
+            If ShowKey Then g.DrawString(txtKey.Trim(), f, Brushes.Black, New RectangleF(45, 374, 301, 130))
         Else
             g.DrawString(txtGraphHeading, fb, Brushes.Black, New RectangleF(50, 4, 960, 18))
             g.FillRectangle(Brushes.LightGray, 50, 24 + 27 * 7, 18 * 53, 7)
@@ -283,7 +283,7 @@ Public Class frmGraph
                     c = n + 1
                 Loop
             Next
-            If ShowKey Then g.DrawString(txtKey, f, Brushes.Black, New RectangleF(50, 24 + 61 * 7, 960, 56))
+            If ShowKey Then g.DrawString(txtKey.Trim().Replace(vbCrLf & " ", " "), f, Brushes.Black, New RectangleF(50, 24 + 61 * 7, 960, 56))
         End If
     End Sub
 

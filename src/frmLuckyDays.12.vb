@@ -9,7 +9,7 @@ Partial Public Class frmLuckyDays
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim strEastWest As String = cboBirthEastWest.Text
-        Dim strReport, strLine As String
+        Dim strReport, strLine, strTo As String
         Dim t, n, r, d, Score As Short
 
         'birth time as SaveDefaults builds it, less the daylight saving hours
@@ -148,8 +148,8 @@ Partial Public Class frmLuckyDays
         End If
         txtHeading = vbCrLf & " " & strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strDateTo) & vbCrLf & vbCrLf
         ' The graph shows 18 days, the calendar the whole window.
-        If mGraphics Then strLine = strGraphicDateTo Else strLine = strDateTo
-        txtGraphHeading = Space(25) & UCase(strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strLine))
+        If mGraphics Then strTo = strGraphicDateTo Else strTo = strDateTo
+        txtGraphHeading = Space(25) & UCase(strReport & " for " & cboName.Text & " from " & FullDate(strDateFrom) & " to " & FullDate(strTo))
 
         ' Twelve days a band, printing the date line and every row that holds something.
         txtBlock = ""
@@ -168,11 +168,13 @@ Partial Public Class frmLuckyDays
             txtBlock = txtBlock & vbCrLf
         Next
         txtBlock = txtBlock & txtBody
-        txtKey = vbCrLf & " Planets: SU Sun, MO Moon, ME Mercury, VE Venus, MA Mars, JU Jupiter, SA Saturn," & vbCrLf & _
-            " UR Uranus, NE Neptune, PL Pluto.  Aspects: c conjunct, * sextile, t trine, s square," & vbCrLf & _
-            " o opposite, + semi-sextile, - semi-square, i inconjunct.  Good transits are above" & vbCrLf & _
-            " the date line, bad ones below.  $ to $$$$$ and $--->: a lucky (beak) day; Lucky: the" & vbCrLf & _
-            " day after it; .???.: a lucky day between two bad transits; Poss.: a possible day." & vbCrLf
+        txtKey = vbCrLf & " Planets: SU Sun, MO Moon, ME Mercury, VE Venus, MA Mars, JU Jupiter," & vbCrLf & _
+            " SA Saturn, UR Uranus, NE Neptune, PL Pluto." & vbCrLf & _
+            " Aspects: c conjunct, * sextile, t trine, s square, o opposite," & vbCrLf & _
+            " + semi-sextile, - semi-square, i inconjunct." & vbCrLf & _
+            " Good transits are above the date line, bad ones below.  $ to $$$$$ and" & vbCrLf & _
+            " $--->: a lucky (beak) day; Lucky: the day after it; .???.: a lucky day" & vbCrLf & _
+            " between two bad transits; Poss.: a possible day." & vbCrLf
 
         If mGraphics Or Simple Then
             Dim frmG As New frmGraph
