@@ -209,8 +209,7 @@ Public Class ReportWindowTests
                    main.optGraphics.Checked = True
                    main.btnOK.PerformClick()
                    Dim graph = Ui.Open(Of frmGraph)()
-                   Dim bmp As New Bitmap(graph.ClientSize.Width, graph.ClientSize.Height)
-                   graph.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                   Dim bmp As Bitmap = Ui.Picture(graph)
                    ' Cell (row r, day c) is at x = 50 + (c - 1) * 53, y = 24 + 7 * r.
                    Assert.Equal("URtVE", GraphArr(6, 1))
                    Assert.Equal(Color.PaleGreen.ToArgb(), bmp.GetPixel(52, 24 + 7 * 6 + 1).ToArgb())
@@ -229,8 +228,7 @@ Public Class ReportWindowTests
                    main.chkSimplified.Checked = True
                    main.btnOK.PerformClick()
                    Dim calendar = Ui.Open(Of frmGraph)()
-                   Dim bmp As New Bitmap(calendar.ClientSize.Width, calendar.ClientSize.Height)
-                   calendar.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                   Dim bmp As Bitmap = Ui.Picture(calendar)
                    ' March 2010 starts on a Monday: day d is in week (d + 0) \ 7, column (d + 0) Mod 7.
                    Assert.Equal("$", SimpleArr(15))
                    Assert.Equal(Color.RoyalBlue.ToArgb(), bmp.GetPixel(45 + (15 Mod 7) * 43 + 20, 50 + 34 + (15 \ 7) * 47 + 23).ToArgb())

@@ -146,6 +146,13 @@ Friend Module Ui
         Return Nothing
     End Function
 
+    ''' <summary>What a window draws.</summary>
+    Function Picture(f As Form) As Bitmap
+        Dim bmp As New Bitmap(f.ClientSize.Width, f.ClientSize.Height)
+        f.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+        Return bmp
+    End Function
+
     ''' <summary>One day's column of GraphArr.</summary>
     Function Column(day As Integer) As String()
         Return Enumerable.Range(0, MaxRows + 1).Select(Function(r) CStr(GraphArr(r, day))).ToArray()
