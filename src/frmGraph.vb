@@ -169,11 +169,13 @@ Public Class frmGraph
                 Dim grGraph As Graphics = Graphics.FromImage(bmGraph)
                 grGraph.CopyFromScreen(Me.Location.X + 50, Me.Location.Y + 30, 0, 0, _
                                        bmGraph.Size, CopyPixelOperation.SourceCopy)
+                grGraph.Dispose()
             Else
                 bmGraph = New Bitmap(630, 692, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
                 Dim grGraph As Graphics = Graphics.FromImage(bmGraph)
                 grGraph.CopyFromScreen(Me.Location.X + 45, Me.Location.Y + 30, 0, 0, _
                                        bmGraph.Size, CopyPixelOperation.SourceCopy)
+                grGraph.Dispose()
             End If
         End If
 
@@ -183,17 +185,20 @@ Public Class frmGraph
 
         saveFileDialog1.RestoreDirectory = True
         If saveFileDialog1.ShowDialog() = DialogResult.OK Then
-                bmGraph.Save(saveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Jpeg)
+                bmGraph.Save(saveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Gif)
             Else
-                ' On cancel, only Print and Save are shown again before returning.
+                ' On cancel, the buttons and the calendar's Aspects box are shown again before returning.
                 btnPrint.Visible = True
                 btnSave.Visible = True
+                btnExplain.Visible = True
+                If Simple And mGraphics = False Then chkAspects.Visible = True
                 Return
         End If
 
         btnPrint.Visible = True
         btnSave.Visible = True
-        If Simple Or mGraphics = False Then
+        btnExplain.Visible = True
+        If Simple And mGraphics = False Then
             chkAspects.Visible = True
             chkGraph.Visible = False
         End If

@@ -16,11 +16,8 @@ Public Class frmHelpMenu
         ' same, because the window is shared and this form never restores the label.
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "The Daily Chart"
-        ' The body is built by concatenating onto whatever lblMsg already holds, not by assigning
-        ' a fresh string. The result therefore depends on what frmMsg contained before. Once
-        ' frmMsg has been closed, the default instance is recreated on next use and starts again
-        ' from its designer text.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The daily chart shows the aspects the planets form between themselves on a given date." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "The daily chart shows the aspects the planets form between themselves on a given date." & vbCrLf & vbCrLf
 
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "These aspects should not be confused with those the planets make to your birth chart." & vbCrLf & vbCrLf
 
@@ -83,8 +80,8 @@ Public Class frmHelpMenu
     Private Sub lblRunning_Click() Handles lblRunning.Click
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "Running the Report"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "    Select the date from which you wish to view your Lucky Days.  Click 'OK'." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "    A three-month report will be generated starting from the date you selected." & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "    Click the 'Print' button to print the report." & vbCrLf & vbCrLf
@@ -111,8 +108,8 @@ Public Class frmHelpMenu
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "Reading the Report"
 
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Good aspects (60 and 120 degrees) are depicted above the central date line, and bad aspects (90 and 180 degrees) below it. Conjunctions (0 degrees) vary according to the nature of the conjuncting planets." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "Good aspects (60 and 120 degrees) are depicted above the central date line, and bad aspects (90 and 180 degrees) below it. Conjunctions (0 degrees) vary according to the nature of the conjuncting planets." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Luck often occurs on days when there are good aspects on the top, and a final bad aspect ends." & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "This shape, where the good transits 'spill over' the bad, looks like a bird's beak, or a wave breaking." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The '$' rating is a rough indicator of the strength of the lucky day. It is calculated using the number and " & vbCrLf
@@ -177,8 +174,8 @@ Public Class frmHelpMenu
     Private Sub lblClearBeaks_Click() Handles lblClearBeaks.Click
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "Clear Beaks"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "A 'clear' beak refers specifically to the Lucky Day report." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "A 'clear' beak refers specifically to the Lucky Day report." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The reason why it only refers to this report is that certain bad aspects from slow-moving " & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "planets are excluded from this report. " & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "These aspects have been found to not inhibit the 'luck' factor. In fact, they seem at times" & vbCrLf
@@ -299,8 +296,8 @@ Public Class frmHelpMenu
 
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "Progressed Planets"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Progressed planet influences work on a 'day for a year' basis from the day of your birth." & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "Progressed planet influences work on a 'day for a year' basis from the day of your birth." & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "This is because a planet forming an aspect to your birth chart during the early days of your life " & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "influences you in the same manner when you are the same number of years old. " & vbCrLf & vbCrLf
 
@@ -331,8 +328,8 @@ Public Class frmHelpMenu
     Public Sub lblProgressedMoon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblProgressedMoon.Click
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "The Progressed Moon"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The progressed Moon is known as the 'Timer of Events'. The effects only last about a month." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "The progressed Moon is known as the 'Timer of Events'. The effects only last about a month." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "As with planet progressions, the position of the Moon as it forms aspects to your birth chart " & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "during the first few months of your life correlate with events that occur later in your life." & vbCrLf & vbCrLf
 
@@ -366,8 +363,8 @@ Public Class frmHelpMenu
     Public Sub lblDailyChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblDailyChart.Click
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "The Daily Chart"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The daily chart shows the aspects the planets form between themselves on a given date." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "The daily chart shows the aspects the planets form between themselves on a given date." & vbCrLf & vbCrLf
 
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "These aspects should not be confused with those the planets make to your birth chart." & vbCrLf & vbCrLf
 
@@ -459,8 +456,8 @@ Public Class frmHelpMenu
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "How Does it Work?"
 
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "On any given day, you may have so-called 'good' and 'bad' planetary aspects (transits) acting on you. " & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "On any given day, you may have so-called 'good' and 'bad' planetary aspects (transits) acting on you. " & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "The program shows the good aspects above the date line and the bad ones below it." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Lucky days tend to occur when there are one or more good aspects in effect when the last 'bad' " & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "aspect goes out of 'orb' (range). This pattern exists fairly often at times when people experience " & vbCrLf
@@ -488,8 +485,8 @@ Public Class frmHelpMenu
     Private Sub lblSolar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblSolar.Click
         frmMsg.lblDaylightSavings.Visible = False
         frmMsg.lblHeading.Text = "Solar Arcs"
-        ' This handler appends to the existing label text instead of clearing it first.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Solar Arcs (Primary Directions) are of at least equal importance to progressed planets (also known as" & vbCrLf
+        ' Assigning the first line resets the shared label before this topic's text is added.
+        frmMsg.lblMsg.Text = "Solar Arcs (Primary Directions) are of at least equal importance to progressed planets (also known as" & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Secondary Progressions) and involve adding about a degree a year to your natal planet positions." & vbCrLf & vbCrLf
 
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text + "Many astrologers feel that they are even more important than secondary progressions since their " & vbCrLf

@@ -23,8 +23,8 @@ Partial Public Class frmLuckyDays
     Private Sub PictureBox7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox7.Click
         frmMsg.lblDaylightSavings.Visible = True
         frmMsg.lblHeading.Text = "Daylight Savings"
-        ' Each line is appended to whatever lblMsg already holds.
-        frmMsg.lblMsg.Text = frmMsg.lblMsg.Text & "Please note that the longitude, time of birth and daylight savings data are not that crucial to run this software." & vbCrLf & vbCrLf
+        ' Assigning the first line resets the shared label before this note's text is added.
+        frmMsg.lblMsg.Text = "Please note that the longitude, time of birth and daylight savings data are not that crucial to run this software." & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text & "This is because only the planet positions are used to do calculations at this stage and even the faster moving" & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text & "planets only move a relatively small distance each day.  " & vbCrLf & vbCrLf
         frmMsg.lblMsg.Text = frmMsg.lblMsg.Text & "In most cases, an approximation of these will give the same output as totally accurate birth data. " & vbCrLf & vbCrLf
@@ -39,7 +39,7 @@ Partial Public Class frmLuckyDays
         ' two ways the map is opened.
         CalculateGMT = True
         Dim oMap As New frmMap
-        frmMap.Text = "Click on the map where you were born"
+        oMap.Text = "Click on the map where you were born"
         oMap.Show()
 
     End Sub
@@ -72,7 +72,7 @@ Partial Public Class frmLuckyDays
 
         CalculateGMT = False
         Dim oMap As New frmMap
-        frmMap.Text = "Click on the map to select the Longitude for this report"
+        oMap.Text = "Click on the map to select the Longitude for this report"
         oMap.Show()
 
 
@@ -108,6 +108,7 @@ Partial Public Class frmLuckyDays
             optGamblingAfternoon.Enabled = True
             optGamblingEvening.Enabled = True
             chkMoon.Enabled = True
+            optGraphics.Enabled = True
 
             ' The report date is reset to the first of the current month only when leaving a
             ' progression mode. Otherwise the chosen date is kept.
@@ -241,6 +242,7 @@ Partial Public Class frmLuckyDays
     End Sub
 
     Private Sub optProgressedMoon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optProgressedMoon.CheckedChanged
+        If Not optProgressedMoon.Checked Then Exit Sub
         mProgressionReport = "M" 'M=Moon
         Simple = False
         chkSimplified.Checked = False

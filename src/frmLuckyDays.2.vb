@@ -19,7 +19,7 @@ Partial Public Class frmLuckyDays
 #Region "common code here"
 
     Private Sub DisplayError(ByVal ex As Exception)
-        MessageBox.Show(ex.GetType.ToString() + vbCrLf + vbCrLf + ex.Message() + vbCrLf + vbCrLf + ex.StackTrace(), "Error", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Error)
+        MessageBox.Show(ex.GetType.ToString() + vbCrLf + vbCrLf + ex.Message() + vbCrLf + vbCrLf + ex.StackTrace(), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     Public Sub ReadSettings()
@@ -251,7 +251,7 @@ ExitHere:
         cboBirthMonth.SelectedIndex = CInt(Int(CDbl(Mid(strBirthDate, J, I - J)) - 1))
         cboBirthYear.SelectedIndex = CInt(Int(CDbl(Strings.Right(strBirthDate, 4)) - 1920))
         ' A time with no separator is taken as whole hours, e.g. "10" becomes "10:0".
-        If InStr(strBirthTime, ":") = 0 And InStr(strBirthTime, ":") = 0 Then
+        If InStr(strBirthTime, ":") = 0 And InStr(strBirthTime, ".") = 0 Then
             strBirthTime = strBirthTime & ":0"
         End If
         ' One-digit hours may use ":" or "." and always select AM. Both "9:5" and "9:05" give
@@ -312,7 +312,7 @@ ExitHere:
             End If
             I = I + 1
         Loop
-        If I = strCurrentLongitudeEastWest.Length Then
+        If InStr(strCurrentLongitudeEastWest, "E") = 0 And InStr(strCurrentLongitudeEastWest, "W") = 0 Then
             cboCurrentLongitudeDegrees.SelectedIndex = 75
             cboCurrentLongitudeMinutes.SelectedIndex = 1
             cboCurrentEastWest.SelectedIndex = 1
@@ -543,9 +543,11 @@ ExitHere:
         cboCurrentEastWest.SelectedIndex = 1
 
         ' Selecting index 1 first makes the move to index 0 a real change, so SelectedIndexChanged
-        ' is raised for the first name. With one name or none, nothing is selected.
+        ' is raised for the first name. A single name is selected as it stands; with none, nothing is.
         If cboName.Items.Count() > 1 Then
             cboName.SelectedIndex = 1
+            cboName.SelectedIndex = 0
+        ElseIf cboName.Items.Count() = 1 Then
             cboName.SelectedIndex = 0
         Else
             Me.Refresh()

@@ -119,11 +119,11 @@ Partial Public Class frmLuckyDays
             If RBuf2 = "" Then
                 RBuf2 = objStreamReader.ReadLine
             End If
-            ' Lines are skipped until the second character is a digit. Hitting end of file first
+            ' Lines are skipped until the second character is a digit. Running out of lines first
             ' ends the program.
             While Not (IsNumeric(RBuf2.Substring(1, 1)))
                 RBuf2 = objStreamReader.ReadLine
-                If objStreamReader.EndOfStream = True Then
+                If RBuf2 Is Nothing Then
                     MsgBox("Please will you change your system date format to a more standard one to run this system." + vbCrLf + vbCrLf +
                      "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" + vbCrLf +
                       "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" + vbCrLf)
@@ -210,6 +210,7 @@ Partial Public Class frmLuckyDays
             End If
 
         Next
+        objStreamReader.Close()
         'required for crude progression procedure
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         ' Lunar arrays are built - relocated zodaic positions for each day
@@ -245,6 +246,9 @@ Partial Public Class frmLuckyDays
         CurDegPrev = LunArr(arg, 0)                     'set lunar positions as previous
         LunarDegreePrevious = LunArr(arg, 0)                     'set lunar positions as previous
         CurDegFut = LunArr(arg + 1, 0)                  'set lunar positions as future
+        If CurDegFut < CurDegPrev Then
+            CurDegFut = 360 + CurDegFut
+        End If
 
         DegDiff = CurDegFut - CurDegPrev                'difference between previous and future positions
         TimDiff = LunArr(arg + 2, 0) - CurDegFut        'difference between future and future +1 day
@@ -271,6 +275,8 @@ Partial Public Class frmLuckyDays
                     ' so exactly ten records are read.
                     strNPlanet = Mid(NatalArr, x - 11, 3)
                     DegL = Val(Mid(NatalArr, x, 6))             'get next planet position
+                    ' Past 0 degrees the natal positions are carried on by 360 as well.
+                    If CurDegPrev >= 360 Then DegL = DegL + 360
                     ' This is reset before each planet, so an aspect left from the previous planet
                     ' is reported only if GetAspect sets it again.
                     strAspect = "  "
@@ -296,12 +302,12 @@ Partial Public Class frmLuckyDays
 
                         ' RBuf3 to RBuf6 keep the last four distinct aspect and planet keys, such
                         ' as "TRSUN". A repeat of the newest key is skipped quietly. A repeat of
-                        ' one of the three older keys leaves the planet loop, so the remaining
-                        ' planets are not tested at this degree.
+                        ' one of the three older keys skips this planet and goes on to the next.
                         If strAspect & strNPlanet <> RBuf3 Then             'only if an aspect has not just occured
 
                             If strAspect & strNPlanet = RBuf6 Or strAspect & strNPlanet = RBuf5 Or strAspect & strNPlanet = RBuf4 Then
-                                Exit While          'don't recalculate aspect
+                                x = x + 17
+                                Continue While          'don't recalculate aspect
                             End If
 
                             RBuf6 = RBuf5           'changed to make sure that the code calculates every 3rd aspect
@@ -409,7 +415,9 @@ Partial Public Class frmLuckyDays
 
             LunarDegreePrevious = LunArr(arg, 0)
             CurDegFut = LunArr(arg + 1, 0)
-            If CurDegFut < 0 Then
+            ' Past 0 degrees the next day's position is the smaller one, so it is carried on by
+            ' 360: 355 then 8 becomes 355 then 368.
+            If CurDegFut < CurDegPrev Then
                 CurDegFut = 360 + CurDegFut
             End If
 
@@ -444,6 +452,7 @@ ErrHandler:
             "The program won't run if you just copy it to another computer, you must first run the Setup application.  ")
             End
         Else
+            If Not objStreamReader Is Nothing Then objStreamReader.Close()
             MsgBox(Err.Description)
         End If
         Exit Sub
@@ -492,15 +501,16 @@ ErrHandler:
     End Sub
 
     ''' <summary>
-    ''' Turns the birth hour into a percent of a day, so 18 gives 75. Hours above 24 use
-    ''' 100*(24-t)/24, so 30 gives -25, and negative hours keep their sign, so -6 also gives -25.
+    ''' Turns the birth hour into a percent of a day, so 18 gives 75. Hours above 24 fall early
+    ''' the next day and use 100*(t-24)/24, so 30 gives 25, and negative hours keep their sign, so
+    ''' -6 gives -25.
     ''' </summary>
     Private Sub CalculateGMTBirthPercent()
 
         On Error GoTo ErrHandler
 
         If sngGMTBirthTime > 24 Then
-            sngGMTBirthPercent = 100 * (24 - sngGMTBirthTime) / 24
+            sngGMTBirthPercent = 100 * (sngGMTBirthTime - 24) / 24
         ElseIf sngGMTBirthTime < 0 Then
             sngGMTBirthPercent = 100 * (sngGMTBirthTime) / 24
         Else

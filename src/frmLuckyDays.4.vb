@@ -105,10 +105,10 @@ Partial Public Class frmLuckyDays
                 EndDegreesP = objStreamReader.ReadLine()
             End If
             ' Lines whose second character is not a digit are skipped, so only a data line is
-            ' taken as the next day. Reaching the end of the file here ends the program.
+            ' taken as the next day. Running out of lines here ends the program.
             Do While IsNumeric(EndDegreesP.Substring(1, 1)) = False
                 EndDegreesP = objStreamReader.ReadLine()
-                If objStreamReader.EndOfStream Then
+                If EndDegreesP Is Nothing Then
                     MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" & vbCrLf & "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf)
                     End
                 End If
@@ -125,10 +125,10 @@ Partial Public Class frmLuckyDays
         SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 10, 2))) + Int(CDbl(Mid(EndDegreesP, 14, 2))) * 10 / 6 / 100
         Sun = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
         ' A negative interpolated result is brought back into the 0-30 range by adding 30, and the
-        ' sign code then comes from ReduceSign.
+        ' end-of-day sign code is taken back one sign by ReduceSign.
         If Sun < 0 Then
             Sun = 30 + Sun
-            SunDeg = ReduceSign(SunDeg)
+            SunEndDegrees = ReduceSign(SunEndDegrees)
         End If
         ' The Sun takes the end-of-day sign whenever the two days' sign codes differ.
         If SunStartDegrees = SunEndDegrees Then
@@ -292,12 +292,13 @@ Partial Public Class frmLuckyDays
 
 err_clres:
         ' Error 76 is "path not found", as raised when the ephemeris folder is absent. Every
-        ' error, this one included, terminates the program through End.
+        ' error, this one included, is shown and then terminates the program through End.
         If Err.Number = 76 Then
             MsgBox("Sorry, the Lucky Days program has not been installed correctly.  " & vbCrLf & vbCrLf & _
                 "To install the program, double-click on the 'Setup.exe' application.  " & vbCrLf & vbCrLf & "The program won't run if you just copy it to another computer, you must first run the Setup application.  ")
             End
         Else
+            MsgBox(Err.Description)
             End
         End If
 

@@ -123,15 +123,14 @@ Partial Public Class frmLuckyDays
 		CheckDateToday = Inrec2.Substring(0, 8)
 		Do While Not IsNumeric(Inrec2.Substring(1, 1))
 			Inrec2 = srMyFile.ReadLine()
-			' Running out of rows also moves on to the next year's file, but here only the last
-			' digit of the year is stepped.
+			' Running out of rows also moves on to the next year's file, the year going up by one.
 			If srMyFile.EndOfStream Then
 				Part1 = InputFile
 				srMyFile.Close()
-				InputFile = VB.Left(Part1, Part1.Length - 3) & Trim(Str(Int(CDbl(Mid(Part1, Part1.Length - 2, 1))) + 1)) & ".N"
+				InputFile = VB.Left(Part1, Part1.Length - 6) & Trim(Str(Int(CDbl(Mid(Part1, Part1.Length - 5, 4))) + 1)) & ".N"
 				srMyFile = New System.IO.StreamReader(InputFile)
 				Inrec2 = srMyFile.ReadLine()
-				Inrec2 = LineInput(1)
+				Inrec2 = srMyFile.ReadLine()
 				CheckDateToday = Inrec2.Substring(0, 8)
 			End If
 		Loop
@@ -190,9 +189,11 @@ Partial Public Class frmLuckyDays
 			' - 1. A natal 100.00 over 30 days with TotalMovement 0 gives 162.00. The sign stays
 			' the natal one and is not worked out again.
 			SunInc = (SunInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
-			' Subtracting one full circle brings the value back below 360.
+			' Adding or subtracting one full circle brings the value back within 0 to 360.
 			If SunInc >= 360 Then
 				SunInc -= 360
+			ElseIf SunInc < 0 Then
+				SunInc += 360
 			End If
 			SunArr = SunInc
 
@@ -203,6 +204,8 @@ Partial Public Class frmLuckyDays
 			MooInc = (MooInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If MooInc >= 360 Then
 				MooInc -= 360
+			ElseIf MooInc < 0 Then
+				MooInc += 360
 			End If
 			MooArr = MooInc
 
@@ -213,6 +216,8 @@ Partial Public Class frmLuckyDays
 			MerInc = (MerInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If MerInc >= 360 Then
 				MerInc -= 360
+			ElseIf MerInc < 0 Then
+				MerInc += 360
 			End If
 			merArr = MerInc
 
@@ -223,6 +228,8 @@ Partial Public Class frmLuckyDays
 			VenInc = (VenInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If VenInc >= 360 Then
 				VenInc -= 360
+			ElseIf VenInc < 0 Then
+				VenInc += 360
 			End If
 			VenArr = VenInc
 
@@ -233,6 +240,8 @@ Partial Public Class frmLuckyDays
 			MarInc = (MarInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If MarInc >= 360 Then
 				MarInc -= 360
+			ElseIf MarInc < 0 Then
+				MarInc += 360
 			End If
 			MarArr = MarInc
 
@@ -243,6 +252,8 @@ Partial Public Class frmLuckyDays
 			JupInc = (JupInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If JupInc >= 360 Then
 				JupInc -= 360
+			ElseIf JupInc < 0 Then
+				JupInc += 360
 			End If
 			JupArr = JupInc
 
@@ -253,6 +264,8 @@ Partial Public Class frmLuckyDays
 			SatInc = (SatInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If SatInc >= 360 Then
 				SatInc -= 360
+			ElseIf SatInc < 0 Then
+				SatInc += 360
 			End If
 			SatArr = SatInc
 
@@ -263,6 +276,8 @@ Partial Public Class frmLuckyDays
 			UraInc = (UraInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If UraInc >= 360 Then
 				UraInc -= 360
+			ElseIf UraInc < 0 Then
+				UraInc += 360
 			End If
 			UraArr = UraInc
 
@@ -273,6 +288,8 @@ Partial Public Class frmLuckyDays
 			NepInc = (NepInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If NepInc >= 360 Then
 				NepInc -= 360
+			ElseIf NepInc < 0 Then
+				NepInc += 360
 			End If
 			NepArr = NepInc
 
@@ -283,6 +300,8 @@ Partial Public Class frmLuckyDays
 			PluInc = (PluInc) + 93 - (dtDateTo.ToOADate - dtDateFrom.ToOADate) + TotalMovement - 1
 			If PluInc >= 360 Then
 				PluInc -= 360
+			ElseIf PluInc < 0 Then
+				PluInc += 360
 			End If
 			PluArr = PluInc
 
@@ -300,7 +319,7 @@ Partial Public Class frmLuckyDays
 			TodayArr = TodayString
 			TodayString = ""
 			' The progression record is complete here, so the planet columns below are not read.
-			Exit Sub
+			GoTo CloseFile
 
 		End If
 
@@ -452,6 +471,7 @@ Err1:
 		' an unreadable date: the message is shown and End stops the whole application.
 		If Err.Number = 91 Then
 			StopRun = True
+			If Not srMyFile Is Nothing Then srMyFile.Close()
 		Else
 			MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" & vbCrLf & "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf, MsgBoxStyle.OkOnly)
 			End

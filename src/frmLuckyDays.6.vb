@@ -103,7 +103,7 @@ Partial Public Class frmLuckyDays
         If TotDegrees >= 180 And TotDegrees < 210 Then GetSign = "Li"
         If TotDegrees >= 150 And TotDegrees < 180 Then GetSign = "Vi"
         If TotDegrees >= 120 And TotDegrees < 150 Then GetSign = "Le"
-        If TotDegrees >= 90 And TotDegrees < 120 Then GetSign = "Ca"
+        If TotDegrees >= 90 And TotDegrees < 120 Then GetSign = "Cn"
         If TotDegrees >= 60 And TotDegrees < 90 Then GetSign = "Ge"
         If TotDegrees >= 30 And TotDegrees < 60 Then GetSign = "Ta"
         If TotDegrees >= 0 And TotDegrees < 30 Then GetSign = "Ar"

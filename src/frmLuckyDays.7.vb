@@ -71,9 +71,9 @@ Partial Public Class frmLuckyDays
                 End If
             Else
                 If Position1 > Position2 Then
-                    TodayVar = Position1 - (((50 - sngGMTCurrentPercent) / 50) * (Position1 - Position2))
+                    TodayVar = Position1 + (((50 - sngGMTCurrentPercent) / 50) * (Position1 - Position2))
                 Else
-                    TodayVar = Position1 + (((50 - sngGMTCurrentPercent) / 50) * (Position2 - Position1))
+                    TodayVar = Position1 - (((50 - sngGMTCurrentPercent) / 50) * (Position2 - Position1))
                 End If
             End If
         Else
@@ -150,11 +150,6 @@ Partial Public Class frmLuckyDays
                         End If
                     End If
                 End If
-            End If
-
-            ' A 31 Dec choice is pulled back to index 29.
-            If Trim(cboDay.Text) = "31" And cboMonth.Text = "Dec" Then
-                cboDay.SelectedIndex = 29
             End If
 
             ' Assigning a Date to this String uses the thread culture, which was set to en-US just
@@ -371,8 +366,8 @@ Partial Public Class frmLuckyDays
             If cboBirthAMPM.Text = "AM" Then
                 strBirthTime = Trim(cboBirthHours.Text) & ":" & Trim(cboBirthMinutes.Text)
             Else
-                ' PM adds 12 to the hour, so 3 PM with minutes "30" becomes "15:30".
-                strBirthTime = Trim(Str(Int(CDbl(cboBirthHours.Text)) + 12)) & ":" & Trim(cboBirthMinutes.Text)
+                ' PM adds 12 to the hour, so 3 PM with minutes "30" becomes "15:30"; 12 PM stays 12.
+                strBirthTime = Trim(Str(Int(CDbl(cboBirthHours.Text)) Mod 12 + 12)) & ":" & Trim(cboBirthMinutes.Text)
             End If
 
             If InStr(strBirthTime, ":") = 0 And InStr(strBirthTime, ".") = 0 Then strBirthTime = strBirthTime & ".0"
@@ -441,11 +436,9 @@ Partial Public Class frmLuckyDays
             End If
 
         Catch
-            ' Any failure here, including a failure to write the settings, shows the date-format
-            ' message, and the save is lost.
-            MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & _
-                   "To do this, go to Start, Control Panel | Clock, Language and Region | Customize this Format | Date | Short date format" & vbCrLf & _
-                   "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf)
+            ' Any failure here, including a failure to write the settings, shows its own message,
+            ' and the save is lost.
+            MsgBox(Err.Description)
         End Try
 
     End Sub

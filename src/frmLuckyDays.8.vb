@@ -125,11 +125,11 @@ Partial Public Class frmLuckyDays
         If MsgBox("Are you sure you want to delete this person ?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             ' Users holds records separated by "~", with the name as the first "|" field. Records
             ' are written back with a trailing "~", so the last split element is empty and ends
-            ' the loop. Every record matching the name is dropped, and at most 50 are scanned.
+            ' the loop. Every record matching the name is dropped.
             sData3 = Split(My.Settings.Users, "~")
             iCnt = 0
             sData2 = Split(sData3(0), "|")
-            Do While sData2(0) <> "" And iCnt < 50
+            Do While sData2(0) <> "" And iCnt < UBound(sData3)
                 If sData2(0) <> cboName.Text Then sOutData = sOutData & sData3(iCnt) & "~"
                 iCnt += 1
                 sData2 = Split(sData3(iCnt), "|")
@@ -139,7 +139,7 @@ Partial Public Class frmLuckyDays
             Try
                 ' The list is rebuilt from settings after the delete. Errors here are ignored
                 ' because the settings are already saved.
-                cboName.Items.RemoveAt(cboName.SelectedIndex)
+                If cboName.SelectedIndex >= 0 Then cboName.Items.RemoveAt(cboName.SelectedIndex)
                 cboName.Items.Clear()
                 LoadCombos()
                 If cboName.Items.Count > 0 Then cboName.SelectedIndex = 0
@@ -161,14 +161,14 @@ Partial Public Class frmLuckyDays
     Private Sub Image3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Image3.Click
         CalculateGMT = True
         Dim frmM As New frmMap
-        frmMap.Text = "Click on the map where you were born"  ' title of map appears at the top of the form
+        frmM.Text = "Click on the map where you were born"  ' title of map appears at the top of the form
         frmM.Show()
     End Sub
 
     Private Sub Image4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Image4.Click
         CalculateGMT = False
         Dim frmM As New frmMap
-        frmMap.Text = "Click on the map where you currently reside" ' title of map appears at the top of the form
+        frmM.Text = "Click on the map where you currently reside" ' title of map appears at the top of the form
         frmM.Show()
     End Sub
 
@@ -195,7 +195,7 @@ Partial Public Class frmLuckyDays
             Case "Aug" : ADD = 92
             Case "Sep" : ADD = 91
             Case "Oct" : ADD = 92
-            Case "Nov" : ADD = 91
+            Case "Nov" : ADD = 92
             Case "Dec" : ADD = 90
         End Select
 

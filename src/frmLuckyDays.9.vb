@@ -16,12 +16,12 @@ Partial Public Class frmLuckyDays
         NextNumDays = 60
         Select Case cboMonth.Text
             Case "Jan", "Feb", "Aug" : NextNumDays = 92
-            Case "Mar" : NextNumDays = 90
-            Case "Apr", "May" : NextNumDays = 89
+            Case "Mar", "Apr" : NextNumDays = 90
+            Case "May" : NextNumDays = 89
             Case "Jun" : NextNumDays = 92
             Case "Jul" : NextNumDays = 91
-            Case "Sep" : NextNumDays = 92
-            Case "Oct", "Dec" : NextNumDays = 91
+            Case "Sep", "Oct" : NextNumDays = 92
+            Case "Dec" : NextNumDays = 91
             Case "Nov" : NextNumDays = 92
         End Select
 

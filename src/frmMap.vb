@@ -89,8 +89,8 @@ Friend Class frmMap
             lblGMT.Text = "+" & ConvertTimeToString(24 * PercentOffCentre / 200)
             sngBirthLongitude = 180 * PercentOffCentre / 100
             intLongitude = Int(sngBirthLongitude)
-            ' Keeps the degree value within 0 to 179.
-            If intLongitude > 179 Then intLongitude = 179
+            ' Keeps the degree value within 0 to 179, and the minutes below 60.
+            If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
             sngBirthLongitudeRem = 60 * (sngBirthLongitude - intLongitude)
             strMinutes = CStr(Int(sngBirthLongitudeRem))
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(1, 2)
@@ -103,7 +103,7 @@ Friend Class frmMap
             lblGMT.Text = "-" & ConvertTimeToString(24 * PercentOffCentre / 200)
             sngBirthLongitude = 180 * PercentOffCentre / 100
             intLongitude = Int(sngBirthLongitude)
-            If intLongitude > 179 Then intLongitude = 179
+            If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
             sngBirthLongitudeRem = 60 * (sngBirthLongitude - intLongitude)
             strMinutes = CStr(Int(sngBirthLongitudeRem))
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(0, 2)

@@ -129,7 +129,7 @@ Friend Class frmOptions
 		End If
 		' Every shared setting above is already written when this check can exit, so the dialog
 		' stays open with those values in place.
-		If optCustomOrb.Checked = True And CustomOrb = 1 And lblCustomOrb.Text = "" Then
+		If optCustomOrb.Checked = True And CustomOrb = 1 And My.Settings.CustomOrb = "" Then
 			MsgBox("Please set the Custom Orb on the Settings screen")
 			Exit Sub
 		End If

@@ -251,9 +251,9 @@ Err_Handler:
                     Case "Jan"
                         nMonthDay = 61
                     Case "Feb"
-                        ' IsDate on a 29 February string picks the leap-year offset.
+                        ' December and January make 62 days, leap year or not.
                         If IsDate(CStr("29-2-" & frmLuckyDays.cboYear.Text)) Then
-                            nMonthDay = 63
+                            nMonthDay = 62
                         Else
                             nMonthDay = 62
                         End If
@@ -322,8 +322,9 @@ Err_Handler:
         ' (offset 0), picking day 15 when the main form shows day 10 gives column 15 - 10 + 1 = 6.
         nMonthDay = nMonthDay + CInt(cboDay.SelectedItem) - CInt(frmLuckyDays.cboDay.SelectedItem) + 1
 
-        ' Rows 0 through MaxRows, inclusive, are read from the chosen day's column.
-        Do Until nRow > MaxRows
+        ' Rows 0 through MaxRows, inclusive, are read from the chosen day's column. A day before the
+        ' report's first column has no readings.
+        Do Until nRow > MaxRows Or nMonthDay < 0
             strFindme = CStr(GraphArr(nRow, nMonthDay))
 
             ' The third character is the aspect code. Only "S" and "O" take part in the separator

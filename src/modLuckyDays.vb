@@ -139,7 +139,7 @@ Public AnnualReturn As String
         strHour = LTrim(Str(Int(DecimalTime)))
         ' The fraction of an hour becomes minutes divided by 100, so the two decimals after N2 are
         ' the minutes: 7.5 gives "0.30", then "7:30".
-        strMin = Convert.ToSingle((DecimalTime - strHour) * 60 / 100).ToString("N2")
+        strMin = Convert.ToSingle((DecimalTime - strHour) * 60 / 100).ToString("N2", System.Globalization.CultureInfo.InvariantCulture)
 
         If Left(strMin, 1) = "." Then
 
@@ -204,7 +204,7 @@ Public AnnualReturn As String
 
             ' West of GMT the offset is added, so a birth at 22.0 with offset 5 wraps to 3.0 on
             ' the next day.
-            If 12 * (PercentOffCentre / 100) > 24 - sngBirthTime Then
+            If 12 * (PercentOffCentre / 100) >= 24 - sngBirthTime Then
                 sngGMTBirthTime = 12 * PercentOffCentre / 100 - (24 - sngBirthTime)
                 strPosNeg = "+"
                 Call AdjustDate(strPosNeg)

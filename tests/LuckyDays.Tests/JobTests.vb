@@ -26,8 +26,11 @@ Public Class JobTests
                    addName.cmdOK.PerformClick()
                    Assert.Equal("Ada Test", main.cboName.Text)
                    main.cboBirthYear.SelectedIndex = 1980 - 1920
+                   main.cboBirthHours.SelectedIndex = 12
+                   main.cboBirthMinutes.SelectedIndex = 30
+                   main.cboBirthAMPM.SelectedIndex = 1
                    Ui.Answering(DialogResult.No, Sub() main.btnSave.PerformClick())
-                   Assert.Contains("Ada Test|1/1/1980|", Ui.Settings.Users)
+                   Assert.Contains("Ada Test|1/1/1980|12:30|", Ui.Settings.Users)
 
                    main = Ui.Start(fresh:=False)
                    Assert.Contains("Ada Test", main.cboName.Items.Cast(Of Object).Select(Function(o) CStr(o)))
@@ -41,6 +44,15 @@ Public Class JobTests
                    Ui.Open(Of frmNew)().txtName.Text = "Bea Test"
                    Ui.Open(Of frmNew)().cmdOK.PerformClick()
                    Assert.Contains("save this person", Ui.Answering(DialogResult.No, Sub() main.Close()))
+
+                   ' A time stored with a dot reads back; with more than fifty people, deleting one keeps the rest.
+                   Ui.Settings.Users = String.Concat(Enumerable.Range(1, 52).Select(Function(i) "P" & i & "|5/3/1980|9.5|0|0|0W0|0W0|~"))
+                   Ui.Settings.Save()
+                   main = Ui.Start(fresh:=False)
+                   Assert.Equal("9:05 AM", main.cboBirthHours.Text & ":" & main.cboBirthMinutes.Text & " " & main.cboBirthAMPM.Text)
+                   Ui.Answering(DialogResult.OK, Sub() main.btnDelete.PerformClick())
+                   Assert.Equal(51, Ui.Settings.Users.Split("~"c).Count(Function(r) r <> ""))
+                   Assert.Contains("P52|", Ui.Settings.Users)
                End Sub)
     End Sub
 
@@ -55,6 +67,11 @@ Public Class JobTests
                    Dim e As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
                    GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(map.Picture1, {e})
                    Assert.Equal(" 90E48", map.lblLongitude.Text)
+                   Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                   GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(map.Picture1, {e})
+                   Threading.Thread.CurrentThread.CurrentCulture = culture
+                   Assert.Equal("+6:03", map.lblGMT.Text)
                    GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(map.Picture1, {e})
                    Assert.Equal("90 48 East", main.cboBirthLongitudeDegrees.Text & " " & main.cboBirthLongitudeMinutes.Text & " " & main.cboBirthEastWest.Text)
                End Sub)
@@ -113,6 +130,16 @@ Public Class JobTests
                    Assert.Equal("Progressed Moon Report", results.Text)
                    Assert.Contains(" Opposite Sun        07/05/1946   Difficulties : Personal issues", results.txtResults.Text)
                    Assert.Contains(" Trine    Mars       11/10/1946   Good fortune : Work", results.txtResults.Text)
+                   ' The Moon passes 0 degrees on its eighth day, when it squares the natal Moon.
+                   Assert.Contains(" Square   Moon       09/01/1953", results.txtResults.Text)
+                   main.cboBirthMonth.SelectedIndex = 10
+                   main.cboBirthYear.SelectedIndex = 2009 - 1920
+                   Assert.Equal("", Ui.Answering(DialogResult.OK, Sub() main.btnOK.PerformClick()))
+                   ' Born in November 2009, the Moon's days run on into the 2010 table.
+                   Assert.Contains(" 02/11/2109", Ui.Open(Of frmResults)().txtResults.Text)
+                   main.optLuckyDays.Checked = True
+                   Assert.True(main.optGraphics.Enabled)
+                   Assert.Equal(" ", mProgressionReport)
                End Sub)
     End Sub
 
@@ -172,6 +199,13 @@ Public Class ReportWindowTests
                    ' 15 March holds Uranus, Mercury and Sun trine Venus and Venus trine Pluto.
                    Assert.Equal({"URtVE", "VEtPL", "MEtVE", "SUtVE"}, Ui.Column(15).Take(27).Where(Function(c) c <> "....."))
                    Assert.Equal({"Mercury trine Venus:", "Sun trine Venus:", "Uranus trine Venus:", "Venus trine Pluto:"}, titles.OrderBy(Function(t) t))
+                   ' A day before the report's first day has no readings.
+                   main.cboDay.SelectedIndex = 9
+                   main.btnOK.PerformClick()
+                   results = Ui.Open(Of frmResults)()
+                   results.cboDay.SelectedIndex = 4
+                   results.btnInterpret.PerformClick()
+                   Assert.EndsWith("Your Stars for Mar 5, 2010" & vbCrLf, Ui.Open(Of frmComment)().txtComment.Text)
                End Sub)
     End Sub
 
@@ -238,6 +272,15 @@ Public Class ReportWindowTests
                    calendar.Location = Point.Empty
                    Ui.SavingTo(path, Sub() calendar.btnSave.PerformClick())
                    Assert.Equal(New Size(630, 692), Image.FromFile(path).Size)
+                   Assert.Equal("GIF8", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(path), 0, 4))
+                   Assert.True(calendar.btnExplain.Visible And calendar.chkAspects.Visible)
+                   main.optGraphics.Checked = True
+                   main.btnOK.PerformClick()
+                   Dim graph = Ui.Open(Of frmGraph)()
+                   graph.Location = Point.Empty
+                   Ui.SavingTo(path & ".gif", Sub() graph.btnSave.PerformClick())
+                   Assert.True(graph.btnExplain.Visible)
+                   Assert.False(graph.chkAspects.Visible)
                End Sub)
     End Sub
 End Class

@@ -10,6 +10,24 @@ Public Class MainWindowTests
                    main.cmdPrev.PerformClick()
                    main.cmdPrev.PerformClick()
                    Assert.Equal("Dec 2009", main.cboMonth.Text & " " & main.cboYear.Text)
+                   ' Day by day (calendar view), each step is the three months' length.
+                   main.chkSimplified.Checked = True
+                   Dim steps = Function(day As Integer, month As Integer, year As Integer, button As Button) As String
+                                   main.cboDay.SelectedIndex = day - 1
+                                   main.cboMonth.SelectedIndex = month - 1
+                                   main.cboYear.SelectedIndex = year - 1920
+                                   main.btnOK.PerformClick()
+                                   button.PerformClick()
+                                   Return main.cboDay.Text.Trim() & " " & main.cboMonth.Text & " " & main.cboYear.Text
+                               End Function
+                   Assert.Equal("1 Feb 2011", steps(1, 11, 2010, main.cmdNext))
+                   Assert.Equal("1 Jan 2010", steps(1, 4, 2010, main.cmdPrev))
+                   Assert.Equal("1 Jul 2010", steps(1, 10, 2010, main.cmdPrev))
+                   main.chkSimplified.Checked = False
+                   ' The last day of the year is a report date like any other.
+                   main = Ui.StartAt(31, 12, 2010)
+                   main.btnOK.PerformClick()
+                   Assert.Equal("12/31", GraphArr(27, 1))
                    main.cboMonth.SelectedIndex = 9
                    main.cboYear.SelectedIndex = main.cboYear.Items.Count - 1
                    Assert.Contains("Please purchase this software", Ui.Answering(DialogResult.OK, Sub() main.cmdNext.PerformClick()))
@@ -70,6 +88,14 @@ Public Class MainWindowTests
                    Assert.StartsWith("Please note that the longitude", msg.lblMsg.Text)
                    Assert.True(msg.lblDaylightSavings.Visible)
                    msg.Close()
+                   ' Each topic replaces the text before it, so opening one twice shows it once.
+                   Dim menu = Ui.Open(Of frmHelpMenu)()
+                   For Each topic As Label In {menu.lblRunning, menu.lblReading, menu.lblClearBeaks, menu.lblProgressedPlanets, menu.lblProgressedMoon, menu.lblDailyChart, menu.lblHow, menu.lblSolar}
+                       Ui.Click(topic)
+                       Dim once As String = Ui.Open(Of frmMsg)().lblMsg.Text
+                       Ui.Click(topic)
+                       Assert.Equal(once, Ui.Open(Of frmMsg)().lblMsg.Text)
+                   Next
                    Ui.Click(main.Label16)
                    Assert.Equal("Progressed Planets", Ui.Open(Of frmMsg)().lblHeading.Text)
                End Sub)
