@@ -186,15 +186,9 @@ Public Class frmGraph
         saveFileDialog1.RestoreDirectory = True
         If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 bmGraph.Save(saveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Gif)
-            Else
-                ' On cancel, the buttons and the calendar's Aspects box are shown again before returning.
-                btnPrint.Visible = True
-                btnSave.Visible = True
-                btnExplain.Visible = True
-                If Simple And mGraphics = False Then chkAspects.Visible = True
-                Return
         End If
 
+        ' Saved or cancelled, the window's controls are shown again as Load left them.
         btnPrint.Visible = True
         btnSave.Visible = True
         btnExplain.Visible = True
