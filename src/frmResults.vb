@@ -6,8 +6,6 @@ Imports VB = Microsoft.VisualBasic
 Imports System.IO
 Friend Class frmResults
     Inherits System.Windows.Forms.Form
-    Dim nFlash As Integer
-    Dim strPrint As String
 
     Private Sub frmResults_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
@@ -218,15 +216,11 @@ Err_Handler:
         Dim strFindme As String
         Dim strLongTransit As String = ""
         Dim stmInfile As StreamReader
-        Dim nOffSet As Short
-        Dim nThisDay As Integer
         Dim nMonthDay As Integer
         Dim nRow As Integer
-        Dim strBody As String = ""
         Dim strCode As String = ""
         Dim bailOut As Boolean = False
         Dim strTransits As String
-        strBody = ""
         strCode = ""
         ' transits.txt is read from the program's own folder.
         strTransits = My.Application.Info.DirectoryPath & "\transits.txt"
@@ -236,7 +230,6 @@ Err_Handler:
         nRow = 0
         nMonthDay = 0
         strFindme = ""
-        strBody = ""
         bailOut = False
 
         ' strComment is not local. It is cleared here so each click builds a fresh text.
