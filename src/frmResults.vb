@@ -221,7 +221,6 @@ Err_Handler:
         Dim strCode As String = ""
         Dim bailOut As Boolean = False
         Dim strTransits As String
-        strCode = ""
         ' transits.txt is read from the program's own folder.
         strTransits = My.Application.Info.DirectoryPath & "\transits.txt"
 
@@ -230,11 +229,9 @@ Err_Handler:
         nRow = 0
         nMonthDay = 0
         strFindme = ""
-        bailOut = False
 
         ' strComment is not local. It is cleared here so each click builds a fresh text.
         strComment = ""
-        nMonthDay = 0
 
         ' Index 0 adds no offset. Index 1 adds the length of the month before the chosen one, e.g.
         ' "Apr" adds 31 for March. Index 2 uses the fixed offsets below.
