@@ -242,11 +242,7 @@ Err_Handler:
                         nMonthDay = 61
                     Case "Feb"
                         ' December and January make 62 days, leap year or not.
-                        If IsDate(CStr("29-2-" & frmLuckyDays.cboYear.Text)) Then
-                            nMonthDay = 62
-                        Else
-                            nMonthDay = 62
-                        End If
+                        nMonthDay = 62
                     Case "Mar"
                         If IsDate(CStr("2-29-" & frmLuckyDays.cboYear.Text)) Then
                             nMonthDay = 60
