@@ -244,13 +244,13 @@ Err_Handler:
                         ' December and January make 62 days, leap year or not.
                         nMonthDay = 62
                     Case "Mar"
-                        If IsDate(CStr("2-29-" & frmLuckyDays.cboYear.Text)) Then
+                        If IsDate("2-29-" & frmLuckyDays.cboYear.Text) Then
                             nMonthDay = 60
                         Else
                             nMonthDay = 59
                         End If
                     Case "Apr"
-                        If IsDate(CStr("2-29-" & frmLuckyDays.cboYear.Text)) Then
+                        If IsDate("2-29-" & frmLuckyDays.cboYear.Text) Then
                             nMonthDay = 60
                         Else
                             nMonthDay = 59
@@ -279,7 +279,7 @@ Err_Handler:
                     Case "Feb"
                         nMonthDay = nMonthDay + 31
                     Case "Mar"
-                        If IsDate(CStr("2-29-" & frmLuckyDays.cboYear.Text)) Then
+                        If IsDate("2-29-" & frmLuckyDays.cboYear.Text) Then
                             nMonthDay = nMonthDay + 29
                         Else
                             nMonthDay = nMonthDay + 28
@@ -315,7 +315,7 @@ Err_Handler:
 
             ' The third character is the aspect code. Only "S" and "O" take part in the separator
             ' logic below.
-            strCode = Mid(strFindme, CInt(3), 1)
+            strCode = Mid(strFindme, 3, 1)
 
             ' Cells of "....." or cells that start with a digit have no transit to look up.
             If (strFindme = "....." Or IsNumeric(Mid(strFindme, 1, 1))) Then
