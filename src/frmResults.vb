@@ -219,7 +219,7 @@ Err_Handler:
         Dim nMonthDay As Integer
         Dim nRow As Integer
         Dim strCode As String = ""
-        Dim bailOut As Boolean = False
+        Dim skipSeparator As Boolean = False
         Dim strTransits As String
         ' transits.txt is read from the program's own folder.
         strTransits = My.Application.Info.DirectoryPath & "\transits.txt"
@@ -336,9 +336,9 @@ Err_Handler:
                             ' The dashed separator goes in at most once per click: before the
                             ' first square or opposition title, once more than 100 characters have
                             ' been gathered.
-                            If Len(strComment) > 100 And bailOut = False Then
+                            If Len(strComment) > 100 And skipSeparator = False Then
                                 strComment = strComment & vbCrLf & "------------------------------------------------------------------------------------------------" & vbCrLf
-                                bailOut = True
+                                skipSeparator = True
                             End If
                         End If
                         ' The title is centred by its length. A 20-character title gets 38 + (12 -
@@ -354,8 +354,8 @@ Err_Handler:
 
                         If UCase(strCode) = "S" Or UCase(strCode) = "O" Then
                             ' A square or opposition reading longer than 100 characters also sets
-                            ' bailOut, so no separator is added after it.
-                            If Len(strRecord) > 100 Then bailOut = True
+                            ' skipSeparator, so no separator is added after it.
+                            If Len(strRecord) > 100 Then skipSeparator = True
                         End If
                         strComment = strComment & vbCrLf & strRecord & vbCrLf
 
