@@ -29,7 +29,6 @@ Public Class frmGraph
             chkGraph.Visible = True
             chkGraph.Left = btnExplain.Left + 55
             btnSave.Visible = False
-            chkAspects.Visible = False
         End If
         If Simple And Not mGraphics Then Me.ClientSize = New Size(712, 722)
     End Sub
