@@ -40,11 +40,6 @@ Public Class frmGraph
         PrintDocument1.Print()
 
     End Sub
-    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
-        Me.Close()
-
-    End Sub
     Private Sub btnExplain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExplain.Click
 
         Dim f As New frmInfluences
