@@ -368,8 +368,6 @@ Partial Public Class frmLuckyDays
     ''' </summary>
     Private Function DegTot(ByRef Sign As String) As Double
         Dim i As Object
-        Dim PList As Object = ""
-        Dim OCount As Object = 1
         Dim TotDeg As Double = 0
         'Convert position to total degrees
         i = 1
