@@ -320,8 +320,6 @@ Partial Public Class frmLuckyDays
                 ' conjunction but 359.0 is, with OffExact 1.
                 If DegreeDiff >= (360 - Orb) Or DegreeDiff < (0 + Orb) Then
 
-                    If strTPlanet = "MAR" And strNPlanet = "PLU" Then strAspect = strAspect
-
                     'Conjunct is special as no consistent pattern
                     If SettingsArr(2) = 1 Then
                         If DegreeDiff < Orb Then OffExact = DegreeDiff Else If DegreeDiff < 360 Then OffExact = 360 - DegreeDiff Else OffExact = DegreeDiff
@@ -354,10 +352,6 @@ Partial Public Class frmLuckyDays
                     End If
                 End If
             End If
-        End If
-
-        If strAspect = "  " Then
-        Else : strAspect = strAspect
         End If
 
     End Sub
@@ -406,10 +400,6 @@ Partial Public Class frmLuckyDays
 
             If strAspect = "CO" And strTPlanet = "MAR" And strNPlanet = "VEN" Then
                 AboveLine = False
-            End If
-
-            If strAspect = "CO" And strTPlanet = "MAR" And strNPlanet = "PLU" Then
-                AboveLine = AboveLine
             End If
 
         Else
