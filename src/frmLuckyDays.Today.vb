@@ -382,9 +382,6 @@ Partial Public Class frmLuckyDays
 		MarSign = GetSign(MarInc)
 		MarRem = GetRemainder(MarInc)
 		MarArr = MarInc
-		If strTPlanet = "JUP" Then
-			strNPlanet = strNPlanet
-		End If
 
 		' JUPITER
 
