@@ -48,7 +48,7 @@ Partial Public Class frmLuckyDays
 
 		PluChar = Space(2)
 
-		Dim SunArr, MooArr, merArr, VenArr, MarArr, JupArr, SatArr, UraArr, NepArr, PluArr As Double
+		Dim SunPos, MooPos, MerPos, VenPos, MarPos, JupPos, SatPos, UraPos, NepPos, PluPos As Double
 
 		Dim CheckDateToday As String = ""
 
@@ -172,7 +172,7 @@ Partial Public Class frmLuckyDays
 
 		SunSign = GetSign(SunInc)
 		SunRem = GetRemainder(SunInc)
-		SunArr = SunInc
+		SunPos = SunInc
 
 		'for progressions
 
@@ -195,7 +195,7 @@ Partial Public Class frmLuckyDays
 			ElseIf SunInc < 0 Then
 				SunInc += 360
 			End If
-			SunArr = SunInc
+			SunPos = SunInc
 
 			'moon
 
@@ -207,7 +207,7 @@ Partial Public Class frmLuckyDays
 			ElseIf MooInc < 0 Then
 				MooInc += 360
 			End If
-			MooArr = MooInc
+			MooPos = MooInc
 
 			'mercury
 
@@ -219,7 +219,7 @@ Partial Public Class frmLuckyDays
 			ElseIf MerInc < 0 Then
 				MerInc += 360
 			End If
-			merArr = MerInc
+			MerPos = MerInc
 
 			'venus
 
@@ -231,7 +231,7 @@ Partial Public Class frmLuckyDays
 			ElseIf VenInc < 0 Then
 				VenInc += 360
 			End If
-			VenArr = VenInc
+			VenPos = VenInc
 
 			'mars
 
@@ -243,7 +243,7 @@ Partial Public Class frmLuckyDays
 			ElseIf MarInc < 0 Then
 				MarInc += 360
 			End If
-			MarArr = MarInc
+			MarPos = MarInc
 
 			'jupiter
 
@@ -255,7 +255,7 @@ Partial Public Class frmLuckyDays
 			ElseIf JupInc < 0 Then
 				JupInc += 360
 			End If
-			JupArr = JupInc
+			JupPos = JupInc
 
 			'saturn
 
@@ -267,7 +267,7 @@ Partial Public Class frmLuckyDays
 			ElseIf SatInc < 0 Then
 				SatInc += 360
 			End If
-			SatArr = SatInc
+			SatPos = SatInc
 
 			'uranus
 
@@ -279,7 +279,7 @@ Partial Public Class frmLuckyDays
 			ElseIf UraInc < 0 Then
 				UraInc += 360
 			End If
-			UraArr = UraInc
+			UraPos = UraInc
 
 			'neptune
 
@@ -291,7 +291,7 @@ Partial Public Class frmLuckyDays
 			ElseIf NepInc < 0 Then
 				NepInc += 360
 			End If
-			NepArr = NepInc
+			NepPos = NepInc
 
 			'Pluto
 
@@ -303,19 +303,19 @@ Partial Public Class frmLuckyDays
 			ElseIf PluInc < 0 Then
 				PluInc += 360
 			End If
-			PluArr = PluInc
+			PluPos = PluInc
 
 			TodayString = VB.Left(Inrec1, 8)
-			TodayString = TodayString & "SUN" & Convert.ToDouble(SunInc).ToString("000.00") & SunSign & Convert.ToDouble(SunArr).ToString("000.00")
-			TodayString = TodayString & "MOO" & Convert.ToDouble(MooInc).ToString("000.00") & MooSign & Convert.ToDouble(MooArr).ToString("000.00")
-			TodayString = TodayString & "MER" & Convert.ToDouble(MerInc).ToString("000.00") & MerSign & Convert.ToDouble(merArr).ToString("000.00")
-			TodayString = TodayString & "VEN" & Convert.ToDouble(VenInc).ToString("000.00") & VenSign & Convert.ToDouble(VenArr).ToString("000.00")
-			TodayString = TodayString & "MAR" & Convert.ToDouble(MarInc).ToString("000.00") & MarSign & Convert.ToDouble(MarArr).ToString("000.00")
-			TodayString = TodayString & "JUP" & Convert.ToDouble(JupInc).ToString("000.00") & JupSign & Convert.ToDouble(JupArr).ToString("000.00")
-			TodayString = TodayString & "SAT" & Convert.ToDouble(SatInc).ToString("000.00") & SatSign & Convert.ToDouble(SatArr).ToString("000.00")
-			TodayString = TodayString & "URA" & Convert.ToDouble(UraInc).ToString("000.00") & UraSign & Convert.ToDouble(UraArr).ToString("000.00")
-			TodayString = TodayString & "NEP" & Convert.ToDouble(NepInc).ToString("000.00") & NepSign & Convert.ToDouble(NepArr).ToString("000.00")
-			TodayString = TodayString & "PLU" & Convert.ToDouble(PluInc).ToString("000.00") & PluSign & Convert.ToDouble(PluArr).ToString("000.00")
+			TodayString = TodayString & "SUN" & Convert.ToDouble(SunInc).ToString("000.00") & SunSign & Convert.ToDouble(SunPos).ToString("000.00")
+			TodayString = TodayString & "MOO" & Convert.ToDouble(MooInc).ToString("000.00") & MooSign & Convert.ToDouble(MooPos).ToString("000.00")
+			TodayString = TodayString & "MER" & Convert.ToDouble(MerInc).ToString("000.00") & MerSign & Convert.ToDouble(MerPos).ToString("000.00")
+			TodayString = TodayString & "VEN" & Convert.ToDouble(VenInc).ToString("000.00") & VenSign & Convert.ToDouble(VenPos).ToString("000.00")
+			TodayString = TodayString & "MAR" & Convert.ToDouble(MarInc).ToString("000.00") & MarSign & Convert.ToDouble(MarPos).ToString("000.00")
+			TodayString = TodayString & "JUP" & Convert.ToDouble(JupInc).ToString("000.00") & JupSign & Convert.ToDouble(JupPos).ToString("000.00")
+			TodayString = TodayString & "SAT" & Convert.ToDouble(SatInc).ToString("000.00") & SatSign & Convert.ToDouble(SatPos).ToString("000.00")
+			TodayString = TodayString & "URA" & Convert.ToDouble(UraInc).ToString("000.00") & UraSign & Convert.ToDouble(UraPos).ToString("000.00")
+			TodayString = TodayString & "NEP" & Convert.ToDouble(NepInc).ToString("000.00") & NepSign & Convert.ToDouble(NepPos).ToString("000.00")
+			TodayString = TodayString & "PLU" & Convert.ToDouble(PluInc).ToString("000.00") & PluSign & Convert.ToDouble(PluPos).ToString("000.00")
 			TodayArr = TodayString
 			TodayString = ""
 			' The progression record is complete here, so the planet columns below are not read.
@@ -337,7 +337,7 @@ Partial Public Class frmLuckyDays
 			STOREXDEGREE2 = MooInc
 		End If
 		MooSign = GetSign(MooInc)
-		MooArr = MooInc
+		MooPos = MooInc
 		MooRem = GetRemainder(MooInc)
 
 		'MERCURY
@@ -354,7 +354,7 @@ Partial Public Class frmLuckyDays
 		End If
 		MerSign = GetSign(MerInc)
 		MerRem = GetRemainder(MerInc)
-		merArr = MerInc
+		MerPos = MerInc
 
 		'VENUS
 
@@ -370,7 +370,7 @@ Partial Public Class frmLuckyDays
 		End If
 		VenSign = GetSign(VenInc)
 		VenRem = GetRemainder(VenInc)
-		VenArr = VenInc
+		VenPos = VenInc
 
 		' MARS
 
@@ -381,7 +381,7 @@ Partial Public Class frmLuckyDays
 		MarInc = GetTruePos(FirstPos, SecondPos)
 		MarSign = GetSign(MarInc)
 		MarRem = GetRemainder(MarInc)
-		MarArr = MarInc
+		MarPos = MarInc
 
 		' JUPITER
 
@@ -392,7 +392,7 @@ Partial Public Class frmLuckyDays
 		JupInc = GetTruePos(FirstPos, SecondPos)
 		JupSign = GetSign(JupInc)
 		JupRem = GetRemainder(JupInc)
-		JupArr = JupInc
+		JupPos = JupInc
 
 		'SATURN
 
@@ -403,7 +403,7 @@ Partial Public Class frmLuckyDays
 		SatInc = GetTruePos(FirstPos, SecondPos)
 		SatSign = GetSign(SatInc)
 		SatRem = GetRemainder(SatInc)
-		SatArr = SatInc
+		SatPos = SatInc
 
 		'URANUS
 
@@ -414,7 +414,7 @@ Partial Public Class frmLuckyDays
 		UraInc = GetTruePos(FirstPos, SecondPos)
 		UraSign = GetSign(UraInc)
 		UraRem = GetRemainder(UraInc)
-		UraArr = UraInc
+		UraPos = UraInc
 
 		'NEPTUNE
 
@@ -425,7 +425,7 @@ Partial Public Class frmLuckyDays
 		NepInc = GetTruePos(FirstPos, SecondPos)
 		NepSign = GetSign(NepInc)
 		NepRem = GetRemainder(NepInc)
-		NepArr = NepInc
+		NepPos = NepInc
 
 		'PLUTO
 
@@ -436,21 +436,21 @@ Partial Public Class frmLuckyDays
 		PluInc = GetTruePos(FirstPos, SecondPos)
 		PluSign = GetSign(PluInc)
 		PluRem = GetRemainder(PluInc)
-		PluArr = PluInc
+		PluPos = PluInc
 
 		' Record layout is the eight-character date from Inrec1, then for each planet a
 		' three-letter tag, the position as 000.00, the sign, and the position again as 000.00.
 		TodayString = VB.Left(Inrec1, 8)
-		TodayString = TodayString & "SUN" & Convert.ToDouble(SunInc).ToString("000.00") & SunSign & Convert.ToDouble(SunArr).ToString("000.00")
-		TodayString = TodayString & "MOO" & Convert.ToDouble(MooInc).ToString("000.00") & MooSign & Convert.ToDouble(MooArr).ToString("000.00")
-		TodayString = TodayString & "MER" & Convert.ToDouble(MerInc).ToString("000.00") & MerSign & Convert.ToDouble(merArr).ToString("000.00")
-		TodayString = TodayString & "VEN" & Convert.ToDouble(VenInc).ToString("000.00") & VenSign & Convert.ToDouble(VenArr).ToString("000.00")
-		TodayString = TodayString & "MAR" & Convert.ToDouble(MarInc).ToString("000.00") & MarSign & Convert.ToDouble(MarArr).ToString("000.00")
-		TodayString = TodayString & "JUP" & Convert.ToDouble(JupInc).ToString("000.00") & JupSign & Convert.ToDouble(JupArr).ToString("000.00")
-		TodayString = TodayString & "SAT" & Convert.ToDouble(SatInc).ToString("000.00") & SatSign & Convert.ToDouble(SatArr).ToString("000.00")
-		TodayString = TodayString & "URA" & Convert.ToDouble(UraInc).ToString("000.00") & UraSign & Convert.ToDouble(UraArr).ToString("000.00")
-		TodayString = TodayString & "NEP" & Convert.ToDouble(NepInc).ToString("000.00") & NepSign & Convert.ToDouble(NepArr).ToString("000.00")
-		TodayString = TodayString & "PLU" & Convert.ToDouble(PluInc).ToString("000.00") & PluSign & Convert.ToDouble(PluArr).ToString("000.00")
+		TodayString = TodayString & "SUN" & Convert.ToDouble(SunInc).ToString("000.00") & SunSign & Convert.ToDouble(SunPos).ToString("000.00")
+		TodayString = TodayString & "MOO" & Convert.ToDouble(MooInc).ToString("000.00") & MooSign & Convert.ToDouble(MooPos).ToString("000.00")
+		TodayString = TodayString & "MER" & Convert.ToDouble(MerInc).ToString("000.00") & MerSign & Convert.ToDouble(MerPos).ToString("000.00")
+		TodayString = TodayString & "VEN" & Convert.ToDouble(VenInc).ToString("000.00") & VenSign & Convert.ToDouble(VenPos).ToString("000.00")
+		TodayString = TodayString & "MAR" & Convert.ToDouble(MarInc).ToString("000.00") & MarSign & Convert.ToDouble(MarPos).ToString("000.00")
+		TodayString = TodayString & "JUP" & Convert.ToDouble(JupInc).ToString("000.00") & JupSign & Convert.ToDouble(JupPos).ToString("000.00")
+		TodayString = TodayString & "SAT" & Convert.ToDouble(SatInc).ToString("000.00") & SatSign & Convert.ToDouble(SatPos).ToString("000.00")
+		TodayString = TodayString & "URA" & Convert.ToDouble(UraInc).ToString("000.00") & UraSign & Convert.ToDouble(UraPos).ToString("000.00")
+		TodayString = TodayString & "NEP" & Convert.ToDouble(NepInc).ToString("000.00") & NepSign & Convert.ToDouble(NepPos).ToString("000.00")
+		TodayString = TodayString & "PLU" & Convert.ToDouble(PluInc).ToString("000.00") & PluSign & Convert.ToDouble(PluPos).ToString("000.00")
 		TodayArr = TodayString
 		TodayString = ""
 
