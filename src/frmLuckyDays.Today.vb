@@ -22,31 +22,11 @@ Partial Public Class frmLuckyDays
 		Dim NepInc As Object = 0.0
 		Dim PluInc As Object = 0.0
 
-		Dim TodayString, Inrec1, Inrec2, SunChar, merChr, MooChar, VenChar, MarChar, JupChar, SatChar, UraChar, NepChar, PluChar As String
+		Dim TodayString, Inrec1, Inrec2 As String
 
 		Inrec1 = Space(78)
 
 		Inrec2 = Space(78)
-
-		SunChar = Space(2)
-
-		merChr = Space(2)
-
-		MooChar = Space(2)
-
-		VenChar = Space(2)
-
-		MarChar = Space(2)
-
-		JupChar = Space(2)
-
-		SatChar = Space(2)
-
-		UraChar = Space(2)
-
-		NepChar = Space(2)
-
-		PluChar = Space(2)
 
 		Dim SunPos, MooPos, MerPos, VenPos, MarPos, JupPos, SatPos, UraPos, NepPos, PluPos As Double
 
