@@ -32,7 +32,7 @@ Partial Public Class frmLuckyDays
 
 		Dim CheckDateToday As String = ""
 
-		Dim TheInputFile, S, Part1, CutString1, CutString2 As String
+		Dim EphemerisFolder, RowDate, Part1, CutString1, CutString2 As String
 
 		Dim FirstPos, SecondPos As Double
 
@@ -41,7 +41,7 @@ Partial Public Class frmLuckyDays
 		Dim Movement As Double = 1
 
 		On Error GoTo Err1
-		TheInputFile = My.Application.Info.DirectoryPath & "\ephemeris\"
+		EphemerisFolder = My.Application.Info.DirectoryPath & "\ephemeris\"
 		' CharDate must match the row dates as FormatCheckDate returns them: two-digit month, day
 		' and year. 7 March 2024 gives "03/07/24".
 		Select Case Month(dtDateFrom)
@@ -63,14 +63,14 @@ Partial Public Class frmLuckyDays
 		Century = VB.Left(Year(dtDateFrom), 2)
 		' There is one file per year, named from the century and the two-digit year, so 2024 opens
 		' ephemeris\2024.N.
-		InputFile = TheInputFile & Century & VB.Right(CharDate, 2) & ".N"
+		InputFile = EphemerisFolder & Century & VB.Right(CharDate, 2) & ".N"
 		Dim srMyFile As New System.IO.StreamReader(InputFile)
 		' Stops with Inrec1 on the row for CharDate and the reader at the line after it.
 		Do Until srMyFile.EndOfStream
 
 			Inrec1 = srMyFile.ReadLine()
-			S = VB.Left(Inrec1, 8)
-			CheckDateToday = FormatCheckDate(S)
+			RowDate = VB.Left(Inrec1, 8)
+			CheckDateToday = FormatCheckDate(RowDate)
 			If CheckDateToday = CharDate Then
 				Exit Do
 			End If
