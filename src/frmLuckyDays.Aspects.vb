@@ -475,7 +475,7 @@ Partial Public Class frmLuckyDays
     ''' "01/02/99". Input shorter than 8 gives a shorter result.
     ''' </summary>
     Private Function FormatCheckDate(ByRef strDate As String) As String
-        On Error GoTo Err_GetDateRanges
+        On Error GoTo Err_FormatCheckDate
 
         Dim i As Short
         Dim strTemp As String
@@ -492,10 +492,10 @@ Partial Public Class frmLuckyDays
 
         FormatCheckDate = strTemp
 
-Exit_Err_GetDateRanges: On Error GoTo 0 : Exit Function
+Exit_Err_FormatCheckDate: On Error GoTo 0 : Exit Function
 
 ' On error the message is shown and the function returns without a value.
-Err_GetDateRanges: MsgBox(Err.Description) : Resume Exit_Err_GetDateRanges
+Err_FormatCheckDate: MsgBox(Err.Description) : Resume Exit_Err_FormatCheckDate
 
     End Function
 
