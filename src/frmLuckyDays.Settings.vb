@@ -7,10 +7,10 @@ Imports System.Convert
 Partial Public Class frmLuckyDays
     Inherits System.Windows.Forms.Form
 
-    Private STOREXDEGREE1 As Double = 0
-    Private STOREXDEGREE2 As Double = 0
-    Private STOREXDEGREE3 As Double = 0
-    Private STOREXDEGREE4 As Double = 0
+    Private LastSunPos As Double = 0
+    Private LastMooPos As Double = 0
+    Private LastMerPos As Double = 0
+    Private LastVenPos As Double = 0
 
     Public Sub New()
         InitializeComponent()

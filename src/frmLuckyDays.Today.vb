@@ -7,7 +7,7 @@ Partial Public Class frmLuckyDays
 	''' <summary>
 	''' Builds TodayArr for dtDateFrom from that day's ephemeris row and the row after it. When
 	''' mProgressionReport is "S" it instead advances the natal positions held in NatalArr.
-	''' TotalMovement and STOREXDEGREE1 to STOREXDEGREE4 keep their values between calls.
+	''' TotalMovement and LastSunPos to LastVenPos keep their values between calls.
 	''' </summary>
 	Private Sub GetToday()
 
@@ -145,9 +145,9 @@ Partial Public Class frmLuckyDays
 		' A negative GetTruePos result is replaced by the last value kept for that planet. Only
 		' the Sun, Moon, Mercury and Venus have this fallback.
 		If SunInc < 0 Then
-			SunInc = STOREXDEGREE1
+			SunInc = LastSunPos
 		Else
-			STOREXDEGREE1 = SunInc
+			LastSunPos = SunInc
 		End If
 
 		SunSign = GetSign(SunInc)
@@ -312,9 +312,9 @@ Partial Public Class frmLuckyDays
 		SecondPos = ConvertTo360(CutString2, Int(CDbl(Mid(Inrec2, 17, 2))) + Int(CDbl(Mid(Inrec2, 21, 2))) * 10 / 6 / 100)
 		MooInc = GetTruePos(FirstPos, SecondPos)
 		If MooInc < 0 Then
-			MooInc = STOREXDEGREE2
+			MooInc = LastMooPos
 		Else
-			STOREXDEGREE2 = MooInc
+			LastMooPos = MooInc
 		End If
 		MooSign = GetSign(MooInc)
 		MooPos = MooInc
@@ -328,9 +328,9 @@ Partial Public Class frmLuckyDays
 		SecondPos = ConvertTo360(CutString2, Int(CDbl(Mid(Inrec2, 24, 2))) + Int(CDbl(Mid(Inrec2, 28, 2))) * 10 / 6 / 100)
 		MerInc = GetTruePos(FirstPos, SecondPos)
 		If MerInc < 0 Then
-			MerInc = STOREXDEGREE3
+			MerInc = LastMerPos
 		Else
-			STOREXDEGREE3 = MerInc
+			LastMerPos = MerInc
 		End If
 		MerSign = GetSign(MerInc)
 		MerRem = GetRemainder(MerInc)
@@ -344,9 +344,9 @@ Partial Public Class frmLuckyDays
 		SecondPos = ConvertTo360(CutString2, Int(CDbl(Mid(Inrec2, 31, 2))) + Int(CDbl(Mid(Inrec2, 35, 2))) * 10 / 6 / 100)
 		VenInc = GetTruePos(FirstPos, SecondPos)
 		If VenInc < 0 Then
-			VenInc = STOREXDEGREE4
+			VenInc = LastVenPos
 		Else
-			STOREXDEGREE4 = VenInc
+			LastVenPos = VenInc
 		End If
 		VenSign = GetSign(VenInc)
 		VenRem = GetRemainder(VenInc)
