@@ -233,11 +233,11 @@ Public AnnualReturn As String
 
         ' Formatting a known date in the current culture reveals its day/month/year order. That
         ' order decides how strGMTBirthDate must be arranged before CDate can read it.
-        Dim strBaby As String = CDate("1 Jul 1999")
+        Dim strSampleDate As String = CDate("1 Jul 1999")
 
         ' A leading "7" or "07" means the culture writes the month first, so the stored MM/dd/yy
         ' text is parsed as it stands.
-        If strBaby.Substring(0, 1) = "7" Or strBaby.Substring(0, 2) = "07" Then 'UK
+        If strSampleDate.Substring(0, 1) = "7" Or strSampleDate.Substring(0, 2) = "07" Then 'UK
 
             If strPosNeg = "+" Then 'Should be... west?
                 'gmt date = date + 1
@@ -251,7 +251,7 @@ Public AnnualReturn As String
             ' becomes "03/ 5/99".
             If Mid(strGMTBirthDate, 4, 1) = "0" Then strGMTBirthDate = Left(strGMTBirthDate, 3) & " " & Mid(strGMTBirthDate, 5, 4)
 
-        ElseIf strBaby.Substring(0, 2) = "99" Or strBaby.Substring(0, 4) = "1999" Then 'USA w/4digit yr
+        ElseIf strSampleDate.Substring(0, 2) = "99" Or strSampleDate.Substring(0, 4) = "1999" Then 'USA w/4digit yr
 
             ' Year-first culture: "MM/dd/yy" is rearranged to year, month, day before parsing,
             ' e.g. "03/15/99" becomes "99/03/15".
