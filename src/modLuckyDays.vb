@@ -177,7 +177,6 @@ Public AnnualReturn As String
     ''' date as MM/dd/yy, because AdjustDate changes it in place.
     ''' </summary>
     Public Sub CalculateGMTBirthTime(ByRef EastWest As String)
-        Dim strPosNeg As String
 
         If EastWest = "East" Then
 
@@ -186,14 +185,12 @@ Public AnnualReturn As String
             ' day.
             If 12 * (PercentOffCentre / 100) > sngBirthTime Then
                 sngGMTBirthTime = 24 - (12 * (PercentOffCentre / 100) - sngBirthTime)
-                strPosNeg = "-"
-                Call AdjustDate(strPosNeg)
+                Call AdjustDate("-")
             Else
 
                 If sngBirthTime - 12 * (PercentOffCentre / 100) < 0 Then
                     sngGMTBirthTime = (sngBirthTime - 12 * (PercentOffCentre / 100))
-                    strPosNeg = "+"
-                    Call AdjustDate(strPosNeg)
+                    Call AdjustDate("+")
                 Else
                     sngGMTBirthTime = sngBirthTime - 12 * (PercentOffCentre / 100)
                 End If
@@ -206,8 +203,7 @@ Public AnnualReturn As String
             ' the next day.
             If 12 * (PercentOffCentre / 100) >= 24 - sngBirthTime Then
                 sngGMTBirthTime = 12 * PercentOffCentre / 100 - (24 - sngBirthTime)
-                strPosNeg = "+"
-                Call AdjustDate(strPosNeg)
+                Call AdjustDate("+")
             Else
                 sngGMTBirthTime = (sngBirthTime + 12 * (PercentOffCentre / 100))
             End If
