@@ -20,7 +20,6 @@ Friend Class frmOptions
 			Simple = False
 		End If
 		
-		Dim PlanetsFamily As Object = SettingsArr(9)
 		If chkMoon.CheckState = CheckState.Checked Then
 			mIncludeMoon = True
 		Else
