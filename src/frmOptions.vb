@@ -222,14 +222,11 @@ Friend Class frmOptions
 	''' always re-enabled.
 	''' </summary>
 	Private Sub frmOptions_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		frmLuckyDays.btnOK.Enabled = True
 		frmLuckyDays.cmdNext.Enabled = True
 		frmLuckyDays.btnNew.Enabled = True
 		frmLuckyDays.btnDelete.Enabled = True
 		frmLuckyDays.btnSave.Enabled = True
-		eventArgs.Cancel = Cancel
 	End Sub
 	
 	Private Sub imgSettings_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgSettings.Click
