@@ -292,7 +292,7 @@ Friend Class frmOptions
 		End If
 	End Sub
 	
-	Private Sub chkPrintLegend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowLegend.CheckedChanged
+	Private Sub chkShowLegend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowLegend.CheckedChanged
 		If chkShowLegend.CheckState = 0 Then
 			mShowLegend = False
 		Else
@@ -300,7 +300,7 @@ Friend Class frmOptions
 		End If
 	End Sub
 	
-	Private Sub chkPrintLegend_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPrintLegend.CheckedChanged
+	Private Sub chkPrintLegend_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPrintLegend.CheckedChanged
 		If chkPrintLegend.CheckState = 0 Then
 			mPrintLegend = False
 		Else
