@@ -24,11 +24,6 @@ Friend Class frmMap
 	End Sub
 	
 	Private Sub Picture1_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseUp
-		Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-		Dim Shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-		Dim X As Integer = eventArgs.X
-		Dim Y As Integer = eventArgs.Y
-		
 		Dim lngLeft, lngRight, lngZero As Double
 		
 		Dim MouseX, MouseY As Integer
@@ -68,9 +63,6 @@ Friend Class frmMap
 	End Sub
 	
     Private Sub Picture1_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseMove
-        Dim Button As Short = CShort(eventArgs.Button \ &H100000)
-        Dim Shift As Short = CShort(System.Windows.Forms.Control.ModifierKeys \ &H10000)
-
         Dim lngLeft, lngRight, lngZero As Double
 
         Dim MouseX, MouseY As Integer
