@@ -1,7 +1,7 @@
 Friend Class frmMap
 	Inherits System.Windows.Forms.Form
 
-    Private sngBirthLongitudeRem As Short
+    Private intLongitudeMinutes As Short
     Private intLongitude As Short
 	
 	''' <summary>
@@ -43,7 +43,7 @@ Friend Class frmMap
 		' east, 1 is west.
 		If CalculateGMT Then
 			frmLuckyDays.cboBirthLongitudeDegrees.SelectedIndex = intLongitude
-			frmLuckyDays.cboBirthLongitudeMinutes.SelectedIndex = sngBirthLongitudeRem
+			frmLuckyDays.cboBirthLongitudeMinutes.SelectedIndex = intLongitudeMinutes
 			If MouseX > lngZero Then
 				frmLuckyDays.cboBirthEastWest.SelectedIndex = 0
 			Else
@@ -51,7 +51,7 @@ Friend Class frmMap
 			End If
 		Else
 			frmLuckyDays.cboCurrentLongitudeDegrees.SelectedIndex = intLongitude
-			frmLuckyDays.cboCurrentLongitudeMinutes.SelectedIndex = sngBirthLongitudeRem
+			frmLuckyDays.cboCurrentLongitudeMinutes.SelectedIndex = intLongitudeMinutes
 			If MouseX > lngZero Then
 				frmLuckyDays.cboCurrentEastWest.SelectedIndex = 0
 			Else
@@ -83,8 +83,8 @@ Friend Class frmMap
             intLongitude = Int(sngBirthLongitude)
             ' Keeps the degree value within 0 to 179, and the minutes below 60.
             If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
-            sngBirthLongitudeRem = 60 * (sngBirthLongitude - intLongitude)
-            strMinutes = CStr(Int(sngBirthLongitudeRem))
+            intLongitudeMinutes = 60 * (sngBirthLongitude - intLongitude)
+            strMinutes = CStr(Int(intLongitudeMinutes))
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(1, 2)
             lblLongitude.Text = Str(intLongitude) & "E" & strMinutes
         Else
@@ -96,8 +96,8 @@ Friend Class frmMap
             sngBirthLongitude = 180 * PercentOffCentre / 100
             intLongitude = Int(sngBirthLongitude)
             If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
-            sngBirthLongitudeRem = 60 * (sngBirthLongitude - intLongitude)
-            strMinutes = CStr(Int(sngBirthLongitudeRem))
+            intLongitudeMinutes = 60 * (sngBirthLongitude - intLongitude)
+            strMinutes = CStr(Int(intLongitudeMinutes))
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(0, 2)
             lblLongitude.Text = Str(intLongitude) & "W" & strMinutes
         End If
