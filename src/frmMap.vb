@@ -84,7 +84,7 @@ Friend Class frmMap
             ' Keeps the degree value within 0 to 179, and the minutes below 60.
             If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
             intLongitudeMinutes = 60 * (sngBirthLongitude - intLongitude)
-            strMinutes = CStr(Int(intLongitudeMinutes))
+            strMinutes = CStr(intLongitudeMinutes)
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(1, 2)
             lblLongitude.Text = Str(intLongitude) & "E" & strMinutes
         Else
@@ -97,7 +97,7 @@ Friend Class frmMap
             intLongitude = Int(sngBirthLongitude)
             If intLongitude > 179 Then intLongitude = 179 : sngBirthLongitude = 179.99
             intLongitudeMinutes = 60 * (sngBirthLongitude - intLongitude)
-            strMinutes = CStr(Int(intLongitudeMinutes))
+            strMinutes = CStr(intLongitudeMinutes)
             If strMinutes.Length > 2 Then strMinutes = strMinutes.Substring(0, 2)
             lblLongitude.Text = Str(intLongitude) & "W" & strMinutes
         End If
