@@ -236,7 +236,7 @@ Public Class frmGraph
                     c = (d1.AddDays(d - 1) - dStart).Days + 1
                     s = CStr(d)
                     g.DrawRectangle(Pens.Gray, x, y, 43, 47)
-                    If c >= 1 And c <= 93 AndAlso SimpleArr(c) & "" <> "" Then
+                    If c >= 1 And c <= MaxDays AndAlso SimpleArr(c) & "" <> "" Then
                         ' A lucky or possible day is a blue block, with its good transits when
                         ' Aspects is ticked.
                         g.FillRectangle(Brushes.RoyalBlue, x + 1, y + 1, 42, 46)
@@ -255,7 +255,7 @@ Public Class frmGraph
         Else
             g.DrawString(txtGraphHeading, fb, Brushes.Black, New RectangleF(50, 4, 960, 18))
             g.FillRectangle(Brushes.LightGray, 50, 24 + 27 * 7, 18 * 53, 7)
-            For r = 0 To 68
+            For r = 0 To MaxRows
                 c = 1
                 Do While c <= 18
                     s = GraphArr(r, c) & ""
