@@ -215,7 +215,6 @@ Partial Public Class frmLuckyDays
             chkSimplified.Checked = False
             chkSimplified.Enabled = False
             optGraphics.Enabled = True
-            optGraphics.Enabled = True
             optBestDays.Enabled = False
             optPossibleDays.Enabled = False
             chkMoon.Enabled = True
@@ -714,7 +713,6 @@ Partial Public Class frmLuckyDays
         Simple = False
         chkSimplified.Checked = False
         chkSimplified.Enabled = False
-        optGraphics.Enabled = True
         optGraphics.Enabled = True
         optBestDays.Enabled = False
         optPossibleDays.Enabled = False
