@@ -55,8 +55,7 @@ Partial Public Class frmLuckyDays
         lblBirthDate.Text = "Birth Date"
         lblBirthTime.Text = "Birth Time"
         cboName.SelectedIndex = 0
-        Dim NewName As String = ""
-        ReadDefaults(NewName)
+        ReadDefaults()
     End Sub
 
     Private Sub btnOK2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK2.Click
@@ -321,8 +320,7 @@ Partial Public Class frmLuckyDays
                     mFullOrLucky = "F"
                 End If
 
-                Dim NewName As String = ""
-                ReadDefaults(NewName)
+                ReadDefaults()
             End If
 
         End If
