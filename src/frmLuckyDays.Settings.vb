@@ -16,8 +16,6 @@ Partial Public Class frmLuckyDays
         InitializeComponent()
     End Sub
 
-#Region "common code here"
-
     Private Sub DisplayError(ByVal ex As Exception)
         MessageBox.Show(ex.GetType.ToString() + vbCrLf + vbCrLf + ex.Message() + vbCrLf + vbCrLf + ex.StackTrace(), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
@@ -557,7 +555,5 @@ ErrHandler:
         MsgBox(Err.Description)
     End Sub
 
-
-#End Region
 
 End Class
