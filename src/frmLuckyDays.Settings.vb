@@ -233,7 +233,6 @@ ExitHere:
         cboAccuracy.SelectedIndex = intAccuracy
         cboDaylightSavings.SelectedIndex = intDaylight
         I = 1
-        J = 1
         ' Dates are stored day first and must contain two slashes, or this loop never ends. For
         ' "3/11/1985" the first slash is at 2, giving day index 2; the second is at 5, giving
         ' month index 10; and the year gives index 65.
