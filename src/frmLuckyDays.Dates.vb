@@ -87,8 +87,6 @@ Partial Public Class frmLuckyDays
 
     Private Sub SetupDates()
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US", False)
-        Dim usCulture As New CultureInfo("en-US", False)
-        usCulture.DateTimeFormat.ShortDatePattern = "MM/dd/yy"
 
         Dim strTemp As String = ""
         Dim DateLine As String = ""
@@ -245,8 +243,6 @@ Partial Public Class frmLuckyDays
         Dim DateParts() As String
 
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US", False)
-        Dim usCulture As New CultureInfo("en-US", False)
-        usCulture.DateTimeFormat.ShortDatePattern = "MM/dd/yy"
 
         Try
             ' DisplayDate is ByRef, so the caller's variable also gets "-" and "." replaced by

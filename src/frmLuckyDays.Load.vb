@@ -176,8 +176,6 @@ Partial Public Class frmLuckyDays
         ' Forces en-US so that CDate and CStr on strDateFrom and strDateTo read and write the same
         ' month/day order.
         Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US", False)
-        Dim usDtf As New CultureInfo("en-US", False)
-        usDtf.DateTimeFormat.ShortDatePattern = "MM/dd/yy"
 
         ' The step is usually the day count of the three months starting at the selected month,
         ' with February taken as 28 days. For example, Jan gives 31+28+31 = 90. Unmatched month
