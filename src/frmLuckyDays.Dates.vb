@@ -221,14 +221,11 @@ Partial Public Class frmLuckyDays
     End Sub
 
     Private Sub frmLuckyDays_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Cancel is written back unchanged, so the form always closes. Answering No discards
+        ' Cancel is never set, so the form always closes. Answering No discards
         ' unsaved details.
-        Dim Cancel As Boolean = eventArgs.Cancel
-        Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
         If bDirty Then
             If MsgBox("Do you want to save this person's details?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then SaveDefaults()
         End If
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub Image4_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs)
