@@ -332,13 +332,10 @@ Partial Public Class frmLuckyDays
     End Function
 
     Private Sub SaveDefaults()
-        Dim LoadString As String
-
         Try
             Dim NewPersonAtTopOfList As Boolean
             Dim Usergory As Array
 
-            LoadString = My.Settings.Users
             ' The top-of-list question is asked only when more than one name is listed. Otherwise
             ' the record is appended at the end.
             If cboName.Items.Count > 1 Then
