@@ -334,7 +334,7 @@ Partial Public Class frmLuckyDays
     Private Sub SaveDefaults()
         Try
             Dim NewPersonAtTopOfList As Boolean
-            Dim Usergory As Array
+            Dim UserRecords As Array
 
             ' The top-of-list question is asked only when more than one name is listed. Otherwise
             ' the record is appended at the end.
@@ -363,7 +363,7 @@ Partial Public Class frmLuckyDays
             If InStr(strBirthTime, ":") = 0 And InStr(strBirthTime, ".") = 0 Then strBirthTime = strBirthTime & ".0"
 
             Dim UserParts As Array
-            Dim duplicateName As String
+            Dim otherRecords As String
             Dim p As Integer
 
             Dim SaveString(0) As Object
@@ -373,20 +373,20 @@ Partial Public Class frmLuckyDays
 
             ' Settings hold records separated by "~" and fields separated by "|", with the name in
             ' the first field.
-            Usergory = Split(My.Settings.Users, "~")
+            UserRecords = Split(My.Settings.Users, "~")
             p = 0
-            UserParts = Split(Usergory(0), "|")
-            duplicateName = ""
+            UserParts = Split(UserRecords(0), "|")
+            otherRecords = ""
 
             ' Copies every record whose name differs from the current name. Saving therefore
             ' replaces any earlier record with the same name instead of adding a second one. The
             ' loop stops at an empty name field or after as many records as the list holds.
             Do While UserParts(0) <> "" And p < cboName.Items.Count
                 If UserParts(0) <> cboName.Text Then
-                    duplicateName = duplicateName & Usergory(p) & "~"
+                    otherRecords = otherRecords & UserRecords(p) & "~"
                 End If
                 p = p + 1
-                UserParts = Split(Usergory(p), "|")
+                UserParts = Split(UserRecords(p), "|")
             Loop
 
             'Required Value1
@@ -407,9 +407,9 @@ Partial Public Class frmLuckyDays
             If NewPersonAtTopOfList Then
                 ' The new record is placed first or last, and the selection below must match that
                 ' placement.
-                My.Settings.Users = SaveString(0) & "|" & SaveString(1) & "|" & SaveString(2) & "|" & SaveString(3) & "|" & SaveString(4) & "|" & SaveString(5) & "|" & SaveString(6) & "|" & SaveString(7) & "~" & duplicateName
+                My.Settings.Users = SaveString(0) & "|" & SaveString(1) & "|" & SaveString(2) & "|" & SaveString(3) & "|" & SaveString(4) & "|" & SaveString(5) & "|" & SaveString(6) & "|" & SaveString(7) & "~" & otherRecords
             Else
-                My.Settings.Users = duplicateName & SaveString(0) & "|" & SaveString(1) & "|" & SaveString(2) & "|" & SaveString(3) & "|" & SaveString(4) & "|" & SaveString(5) & "|" & SaveString(6) & "|" & SaveString(7) & "~"
+                My.Settings.Users = otherRecords & SaveString(0) & "|" & SaveString(1) & "|" & SaveString(2) & "|" & SaveString(3) & "|" & SaveString(4) & "|" & SaveString(5) & "|" & SaveString(6) & "|" & SaveString(7) & "~"
             End If
             My.Settings.Save()
 
