@@ -120,7 +120,6 @@ Partial Public Class frmLuckyDays
         Dim sData3 As Array
         Dim sData2 As Array
         Dim iCnt As Short
-        Dim sData1(0) As Object
         Dim sOutData As String = ""
         If MsgBox("Are you sure you want to delete this person ?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             ' Users holds records separated by "~", with the name as the first "|" field. Records
