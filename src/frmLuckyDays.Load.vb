@@ -117,21 +117,21 @@ Partial Public Class frmLuckyDays
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        Dim sData3 As Array
-        Dim sData2 As Array
+        Dim UserRecords As Array
+        Dim UserParts As Array
         Dim iCnt As Short
         Dim sOutData As String = ""
         If MsgBox("Are you sure you want to delete this person ?", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
             ' Users holds records separated by "~", with the name as the first "|" field. Records
             ' are written back with a trailing "~", so the last split element is empty and ends
             ' the loop. Every record matching the name is dropped.
-            sData3 = Split(My.Settings.Users, "~")
+            UserRecords = Split(My.Settings.Users, "~")
             iCnt = 0
-            sData2 = Split(sData3(0), "|")
-            Do While sData2(0) <> "" And iCnt < UBound(sData3)
-                If sData2(0) <> cboName.Text Then sOutData = sOutData & sData3(iCnt) & "~"
+            UserParts = Split(UserRecords(0), "|")
+            Do While UserParts(0) <> "" And iCnt < UBound(UserRecords)
+                If UserParts(0) <> cboName.Text Then sOutData = sOutData & UserRecords(iCnt) & "~"
                 iCnt += 1
-                sData2 = Split(sData3(iCnt), "|")
+                UserParts = Split(UserRecords(iCnt), "|")
             Loop
             My.Settings.Users = sOutData
             My.Settings.Save()
