@@ -179,21 +179,21 @@ Partial Public Class frmLuckyDays
         ' The step is usually the day count of the three months starting at the selected month,
         ' with February taken as 28 days. For example, Jan gives 31+28+31 = 90. Unmatched month
         ' text keeps 60.
-        Dim ADD As Integer = 60
+        Dim NextNumDays As Integer = 60
 
         Select Case cboMonth.Text
-            Case "Jan" : ADD = 90
-            Case "Feb" : ADD = 89
-            Case "Mar" : ADD = 92
-            Case "Apr" : ADD = 91
-            Case "May" : ADD = 92
-            Case "Jun" : ADD = 92
-            Case "Jul" : ADD = 92
-            Case "Aug" : ADD = 92
-            Case "Sep" : ADD = 91
-            Case "Oct" : ADD = 92
-            Case "Nov" : ADD = 92
-            Case "Dec" : ADD = 90
+            Case "Jan" : NextNumDays = 90
+            Case "Feb" : NextNumDays = 89
+            Case "Mar" : NextNumDays = 92
+            Case "Apr" : NextNumDays = 91
+            Case "May" : NextNumDays = 92
+            Case "Jun" : NextNumDays = 92
+            Case "Jul" : NextNumDays = 92
+            Case "Aug" : NextNumDays = 92
+            Case "Sep" : NextNumDays = 91
+            Case "Oct" : NextNumDays = 92
+            Case "Nov" : NextNumDays = 92
+            Case "Dec" : NextNumDays = 90
         End Select
 
         If Simple Or mProgressionReport = "P" Then
@@ -202,8 +202,8 @@ Partial Public Class frmLuckyDays
                 dtDateFrom = DateAdd(DateInterval.Day, 18, CDate(strDateFrom))
                 dtDateTo = DateAdd(DateInterval.Day, 18, dtDateTo)
             Else
-                dtDateFrom = DateAdd(DateInterval.Day, ADD, CDate(strDateFrom))
-                dtDateTo = DateAdd(DateInterval.Day, ADD, dtDateTo)
+                dtDateFrom = DateAdd(DateInterval.Day, NextNumDays, CDate(strDateFrom))
+                dtDateTo = DateAdd(DateInterval.Day, NextNumDays, dtDateTo)
             End If
             strDateFrom = CStr(dtDateFrom)
             strDateTo = CStr(dtDateTo)
