@@ -11,7 +11,7 @@ Partial Public Class frmLuckyDays
     ''' day count that depends on the month shown in cboMonth.
     ''' </summary>
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
-        Dim NextNumDays As Int32, nextDate As Date
+        Dim NextNumDays As Int32
         ' Used when cboMonth.Text matches none of the month cases below.
         NextNumDays = 60
         Select Case cboMonth.Text
