@@ -32,10 +32,10 @@ Partial Public Class frmLuckyDays
                 ' 18 days is the same width cmdGraph_Click uses for a progression graph, so each
                 ' step moves back one full graph.
                 dtDateFrom = DateAdd(DateInterval.Day, -18, CDate(strDateFrom))
-                dtDateTo = DateAdd(DateInterval.Day, -18, CDate(dtDateTo))
+                dtDateTo = DateAdd(DateInterval.Day, -18, dtDateTo)
             Else
                 dtDateFrom = DateAdd(DateInterval.Day, -NextNumDays, CDate(strDateFrom))
-                dtDateTo = DateAdd(DateInterval.Day, -NextNumDays, CDate(dtDateTo))
+                dtDateTo = DateAdd(DateInterval.Day, -NextNumDays, dtDateTo)
             End If
             strDateFrom = CStr(dtDateFrom) : strDateTo = CStr(dtDateTo)
             ' The day and month lists run in calendar order from 1 and "Jan", so each index is the
@@ -48,7 +48,7 @@ Partial Public Class frmLuckyDays
         Else
             If mGraphics Then
                 dtDateFrom = DateAdd(DateInterval.Day, -18, CDate(strDateFrom))
-                dtDateTo = DateAdd(DateInterval.Day, -18, CDate(dtDateTo))
+                dtDateTo = DateAdd(DateInterval.Day, -18, dtDateTo)
                 strDateFrom = CStr(dtDateFrom) : strDateTo = CStr(dtDateTo)
 
                 cboDay.SelectedIndex = dtDateFrom.Day - 1
