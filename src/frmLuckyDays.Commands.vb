@@ -247,7 +247,6 @@ done:
             Case "PLU" : If Aspect = "SX" Or Aspect = "TR" Or Aspect = "S+" Then tmpstr2 = "Fortunate power issues, unconscious or hidden influences " Else tmpstr2 = "Power issues, difficult unconscious or hidden influences "
         End Select
         ' An unknown planet code leaves the second part empty.
-        If tmpstr2 = "" Then tmpstr2 = ""
         GetEffect = tmpstr1 & tmpstr2
 
     End Function
