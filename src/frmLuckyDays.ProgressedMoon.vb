@@ -12,7 +12,6 @@ Partial Public Class frmLuckyDays
         Dim g As Object
         Dim arg As Integer
         Dim TimDiff As Double
-        Dim atc As String
         Dim XX As Integer
         Dim LunarDegreePrevious As Double
         Dim LunarDegreeFuture As Double
@@ -187,10 +186,9 @@ Partial Public Class frmLuckyDays
             If objStreamReader.EndOfStream = True Then                  'most times
                 ' At end of file the year before ".N" is raised by one, so ...\2009.N is followed
                 ' by ...\2010.N.
-                atc = strMonthDayYear
                 objStreamReader.Close()
                 'logically not massive.  ensures ephemeris files kept within one year
-                strMonthDayYear = Strings.Left(atc, atc.Length - 6) + Trim(Str(Int(CDbl(Mid(atc, atc.Length - 5, 4))) + 1)) + ".N"
+                strMonthDayYear = Strings.Left(strMonthDayYear, strMonthDayYear.Length - 6) + Trim(Str(Int(CDbl(Mid(strMonthDayYear, strMonthDayYear.Length - 5, 4))) + 1)) + ".N"
 
                 '---------------------------ephmeris file gets incremented here--------------------------------
 
