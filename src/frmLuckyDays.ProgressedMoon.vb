@@ -30,8 +30,8 @@ Partial Public Class frmLuckyDays
         Dim RBuf4 As String = "  "
         Dim RBuf5 As String = "  "
         Dim RBuf6 As String = "  "
-        Dim strResults As String = ""
-        Dim strPlanet As String = ""
+        Dim strPlanetName As String = ""
+        Dim strAspectName As String = ""
         Dim LunArr As Object     ' array to store progressed moon data
         Dim strMonthDayYear As String
         Dim dtmErrectionDate As Date                ' the maximum erection date that impacts upon the peak of the moons effect
@@ -315,44 +315,44 @@ Partial Public Class frmLuckyDays
                             RBuf3 = strAspect & strNPlanet      'stores the latest aspect
                             Select Case strAspect
                                 Case "SX"
-                                    strPlanet = "Sextile "
+                                    strAspectName = "Sextile "
                                 Case "TR"
-                                    strPlanet = "Trine   "
+                                    strAspectName = "Trine   "
                                 Case "SQ"
-                                    strPlanet = "Square  "
+                                    strAspectName = "Square  "
                                 Case "OP"
-                                    strPlanet = "Opposite"
+                                    strAspectName = "Opposite"
                                 Case "CO"
-                                    strPlanet = "Conjunct"
+                                    strAspectName = "Conjunct"
                                 Case "S+"
-                                    strPlanet = "Semi-sxt"
+                                    strAspectName = "Semi-sxt"
                                 Case "S-"
-                                    strPlanet = "Semi-sqr"
+                                    strAspectName = "Semi-sqr"
                                 Case "IN"
-                                    strPlanet = "Inconj  "
+                                    strAspectName = "Inconj  "
                             End Select
 
                             Select Case strNPlanet
                                 Case "SUN"
-                                    strResults = "Sun      "
+                                    strPlanetName = "Sun      "
                                 Case "MOO"
-                                    strResults = "Moon     "
+                                    strPlanetName = "Moon     "
                                 Case "MER"
-                                    strResults = "Mercury  "
+                                    strPlanetName = "Mercury  "
                                 Case "VEN"
-                                    strResults = "Venus    "
+                                    strPlanetName = "Venus    "
                                 Case "MAR"
-                                    strResults = "Mars     "
+                                    strPlanetName = "Mars     "
                                 Case "JUP"
-                                    strResults = "Jupiter  "
+                                    strPlanetName = "Jupiter  "
                                 Case "SAT"
-                                    strResults = "Saturn   "
+                                    strPlanetName = "Saturn   "
                                 Case "URA"
-                                    strResults = "Uranus   "
+                                    strPlanetName = "Uranus   "
                                 Case "NEP"
-                                    strResults = "Neptune  "
+                                    strPlanetName = "Neptune  "
                                 Case "PLU"
-                                    strResults = "Pluto    "
+                                    strPlanetName = "Pluto    "
                             End Select
 
                             'has to account for the increasing distance between enactor and erecter 
@@ -390,12 +390,12 @@ Partial Public Class frmLuckyDays
                             ' test used for parsing.
                             If MMDD Then
 
-                                txtBlock = txtBlock & " " & strPlanet & " " & strResults & "  " & _
+                                txtBlock = txtBlock & " " & strAspectName & " " & strPlanetName & "  " & _
                                String.Format("{0:MM/dd/yyyy}", dtmErrectionDate) + "   " & GetEffect(strAspect, strNPlanet, arg) & vbCrLf
 
                             Else
 
-                                txtBlock = txtBlock & " " & strPlanet & " " & strResults & "  " & _
+                                txtBlock = txtBlock & " " & strAspectName & " " & strPlanetName & "  " & _
                                  String.Format("{0:dd/MM/yyyy}", dtmErrectionDate) + "   " & GetEffect(strAspect, strNPlanet, arg) & vbCrLf
                             End If
 
