@@ -20,7 +20,7 @@ Partial Public Class frmLuckyDays
         Dim CurDegFut As Double
         Dim DegDiff As Double
         Dim x As Integer
-        Dim strEphFName As String
+        Dim strDateKey As String
         Dim RBuf As String = Space(78)
         Dim RBuf2 As String = Space(78)
         Dim SignBuf As String = Space(2)
@@ -33,7 +33,7 @@ Partial Public Class frmLuckyDays
         Dim strPlanetName As String = ""
         Dim strAspectName As String = ""
         Dim LunArr As Object     ' array to store progressed moon data
-        Dim strMonthDayYear As String
+        Dim strEphFile As String
         Dim dtmErrectionDate As Date                ' the maximum erection date that impacts upon the peak of the moons effect
         Dim dtmBaseDateTime As Date                 ' the base time for the effect of the next aspect in the list - i.e. when the aspect starts to become effective in all directions.
         Dim WIntBirthYear As String
@@ -59,19 +59,19 @@ Partial Public Class frmLuckyDays
             strGMTBirthDate = Replace(strGMTBirthDate, "-", "/")
         End If
 
-        strEphFName = strGMTBirthDate
+        strDateKey = strGMTBirthDate
 
         '---------------------------your birthdate and which file relets here--------------------------------
 
-        If Strings.Left(strEphFName, 1) = "0" Then
+        If Strings.Left(strDateKey, 1) = "0" Then
             ' Ephemeris keys pad single digits with a space, so a leading zero is turned into a
             ' space to match.
-            strEphFName = " " + Mid(strEphFName, 2)                     'removes any initial zero from day string
+            strDateKey = " " + Mid(strDateKey, 2)                     'removes any initial zero from day string
         End If
 
         ' Position 7 is the tens digit of the two-digit year in the fixed-width key. A space or 1
         ' gives 20xx, so 00 to 19 fall in 2000-2019, and anything else gives 19xx.
-        If Mid(strEphFName, 7, 1) = " " Or Mid(strEphFName, 7, 1) = "1" Then    'adds a 20 if year started with a space or a 1
+        If Mid(strDateKey, 7, 1) = " " Or Mid(strDateKey, 7, 1) = "1" Then    'adds a 20 if year started with a space or a 1
             WIntBirthYear = "20"
         Else
             WIntBirthYear = "19"                                        'adds a 19 for 20th centuary
@@ -79,14 +79,14 @@ Partial Public Class frmLuckyDays
 
         ' A one-digit year is padded with 0, so " 7/ 4/ 5" opens 2005.N and "12/25/85" opens
         ' 1985.N.
-        If (Mid(strEphFName, 7, 1) = " ") Then
-            strMonthDayYear = My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & "0" & Mid(strEphFName, 8, 1) & ".N"
+        If (Mid(strDateKey, 7, 1) = " ") Then
+            strEphFile = My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & "0" & Mid(strDateKey, 8, 1) & ".N"
         Else
-            strMonthDayYear = (My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & Mid(strEphFName, 7, 2) & ".N")
+            strEphFile = (My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & Mid(strDateKey, 7, 2) & ".N")
         End If
 
         ' A missing ephemeris file or folder raises an error that goes to ErrHandler.
-        Dim objStreamReader As New StreamReader(strMonthDayYear)                 'initialises and builds the filespec
+        Dim objStreamReader As New StreamReader(strEphFile)                 'initialises and builds the filespec
 
         While objStreamReader.EndOfStream = False
 
@@ -94,7 +94,7 @@ Partial Public Class frmLuckyDays
 
             ' RBuf stops on the line whose first 8 characters equal the birth date key. If nothing
             ' matches, the loop runs to end of file.
-            If strEphFName = Strings.Left(RBuf, 8) Then Exit While
+            If strDateKey = Strings.Left(RBuf, 8) Then Exit While
 
         End While
 
@@ -103,7 +103,7 @@ Partial Public Class frmLuckyDays
         ' too; otherwise End stops the whole application at once.
         If objStreamReader.EndOfStream = True Then
             'we have reached the EOF without finding the correct date so we know
-            If DateAndTime.Day(strEphFName) = 31 And Month(strEphFName) = 12 Then               'try the next year and see
+            If DateAndTime.Day(strDateKey) = 31 And Month(strDateKey) = 12 Then               'try the next year and see
                 RBuf2 = RBuf
 
             Else
@@ -188,11 +188,11 @@ Partial Public Class frmLuckyDays
                 ' by ...\2010.N.
                 objStreamReader.Close()
                 'logically not massive.  ensures ephemeris files kept within one year
-                strMonthDayYear = Strings.Left(strMonthDayYear, strMonthDayYear.Length - 6) + Trim(Str(Int(CDbl(Mid(strMonthDayYear, strMonthDayYear.Length - 5, 4))) + 1)) + ".N"
+                strEphFile = Strings.Left(strEphFile, strEphFile.Length - 6) + Trim(Str(Int(CDbl(Mid(strEphFile, strEphFile.Length - 5, 4))) + 1)) + ".N"
 
                 '---------------------------ephmeris file gets incremented here--------------------------------
 
-                objStreamReader = New StreamReader(strMonthDayYear)                 'initialises the strFileSpec
+                objStreamReader = New StreamReader(strEphFile)                 'initialises the strFileSpec
                 ' The first line of each following year's file is read past and never used as a
                 ' day.
                 DateConvert = objStreamReader.ReadLine
