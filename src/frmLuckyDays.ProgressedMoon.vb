@@ -36,7 +36,7 @@ Partial Public Class frmLuckyDays
         Dim strEphFile As String
         Dim dtmErrectionDate As Date                ' the maximum erection date that impacts upon the peak of the moons effect
         Dim dtmBaseDateTime As Date                 ' the base time for the effect of the next aspect in the list - i.e. when the aspect starts to become effective in all directions.
-        Dim WIntBirthYear As String
+        Dim strCentury As String
         Dim sngPeakDateAspect As Double
         'these below are from the natal version
         Dim DegL As Double
@@ -72,17 +72,17 @@ Partial Public Class frmLuckyDays
         ' Position 7 is the tens digit of the two-digit year in the fixed-width key. A space or 1
         ' gives 20xx, so 00 to 19 fall in 2000-2019, and anything else gives 19xx.
         If Mid(strDateKey, 7, 1) = " " Or Mid(strDateKey, 7, 1) = "1" Then    'adds a 20 if year started with a space or a 1
-            WIntBirthYear = "20"
+            strCentury = "20"
         Else
-            WIntBirthYear = "19"                                        'adds a 19 for 20th centuary
+            strCentury = "19"                                        'adds a 19 for 20th centuary
         End If
 
         ' A one-digit year is padded with 0, so " 7/ 4/ 5" opens 2005.N and "12/25/85" opens
         ' 1985.N.
         If (Mid(strDateKey, 7, 1) = " ") Then
-            strEphFile = My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & "0" & Mid(strDateKey, 8, 1) & ".N"
+            strEphFile = My.Application.Info.DirectoryPath & "\ephemeris\" & strCentury & "0" & Mid(strDateKey, 8, 1) & ".N"
         Else
-            strEphFile = (My.Application.Info.DirectoryPath & "\ephemeris\" & WIntBirthYear & Mid(strDateKey, 7, 2) & ".N")
+            strEphFile = (My.Application.Info.DirectoryPath & "\ephemeris\" & strCentury & Mid(strDateKey, 7, 2) & ".N")
         End If
 
         ' A missing ephemeris file or folder raises an error that goes to ErrHandler.
