@@ -273,16 +273,16 @@ Partial Public Class frmLuckyDays
         ' Each body adds a 17-character block: a 3-letter tag, the position as 000.00, the
         ' 2-character sign code and the total as 000.00. That gives 8 + 10 × 17 = 178 characters
         ' as long as every value stays below 1000.
-        NatalRecord = NatalRecord & "SUN" & Convert.ToDouble(Sun).ToString("000.00") & SunDeg & Convert.ToDouble(SunAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "MOO" & Convert.ToDouble(Moo).ToString("000.00") & MooDeg & Convert.ToDouble(MooAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "MER" & Convert.ToDouble(Mer).ToString("000.00") & MerDeg & Convert.ToDouble(MerAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "VEN" & Convert.ToDouble(Ven).ToString("000.00") & VenDeg & Convert.ToDouble(VenAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "MAR" & Convert.ToDouble(Mar).ToString("000.00") & MarDeg & Convert.ToDouble(MarAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "JUP" & Convert.ToDouble(Jup).ToString("000.00") & JupDeg & Convert.ToDouble(JupAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "SAT" & Convert.ToDouble(Sat).ToString("000.00") & SatDeg & Convert.ToDouble(SatAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "URA" & Convert.ToDouble(Ura).ToString("000.00") & UraDeg & Convert.ToDouble(UraAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "NEP" & Convert.ToDouble(Nep).ToString("000.00") & NepDeg & Convert.ToDouble(NepAscs).ToString("000.00")
-        NatalRecord = NatalRecord & "PLU" & Convert.ToDouble(Plu).ToString("000.00") & PluDeg & Convert.ToDouble(PluAscs).ToString("000.00")
+        NatalRecord = NatalRecord & "SUN" & Convert.ToDouble(Sun).ToString("000.00") & SunDeg & SunAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MOO" & Convert.ToDouble(Moo).ToString("000.00") & MooDeg & MooAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MER" & Convert.ToDouble(Mer).ToString("000.00") & MerDeg & MerAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "VEN" & Convert.ToDouble(Ven).ToString("000.00") & VenDeg & VenAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MAR" & Convert.ToDouble(Mar).ToString("000.00") & MarDeg & MarAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "JUP" & Convert.ToDouble(Jup).ToString("000.00") & JupDeg & JupAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "SAT" & Convert.ToDouble(Sat).ToString("000.00") & SatDeg & SatAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "URA" & Convert.ToDouble(Ura).ToString("000.00") & UraDeg & UraAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "NEP" & Convert.ToDouble(Nep).ToString("000.00") & NepDeg & NepAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "PLU" & Convert.ToDouble(Plu).ToString("000.00") & PluDeg & PluAscs.ToString("000.00")
         objStreamReader.Close()
 
         NatalArr = NatalRecord
