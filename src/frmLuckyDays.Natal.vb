@@ -24,7 +24,7 @@ Partial Public Class frmLuckyDays
         Dim SunStartDegrees, SunEndDegrees As String
         Dim SunStartMinutes, SunEndMinutes As Double
 
-        Dim SS, BDayDate As String
+        Dim strCentury, BDayDate As String
 
         Dim SunDeg, MooDeg, MerDeg, VenDeg, MarDeg As String
         Dim JupDeg, SatDeg, UraDeg, NepDeg, PluDeg As String
@@ -63,22 +63,22 @@ Partial Public Class frmLuckyDays
             BDayDate = Mid(BDayDate, 1, 6) & " " & Mid(BDayDate, 8)
         End If
 
-        Dim SunStartFile As String
+        Dim strEphFile As String
 
         ' Two-digit years 00-19 map to 20xx and 20-99 map to 19xx. For example, " 5" opens 2005.N
         ' and "87" opens 1987.N.
         If (Mid(BDayDate, 7, 1) = " " Or Mid(BDayDate, 7, 1) = "0" Or Mid(BDayDate, 7, 1) = "1") Then
-            SS = "20"
+            strCentury = "20"
         Else
-            SS = "19"
+            strCentury = "19"
         End If
         If Mid(BDayDate, 7, 1) = " " Then
-            SunStartFile = My.Application.Info.DirectoryPath & "\ephemeris\" & SS & "0" & Mid(BDayDate, 8, 1) & ".N"
+            strEphFile = My.Application.Info.DirectoryPath & "\ephemeris\" & strCentury & "0" & Mid(BDayDate, 8, 1) & ".N"
         Else
-            SunStartFile = My.Application.Info.DirectoryPath & "\ephemeris\" & SS & Mid(BDayDate, 7, 2) & ".N"
+            strEphFile = My.Application.Info.DirectoryPath & "\ephemeris\" & strCentury & Mid(BDayDate, 7, 2) & ".N"
         End If
 
-        objStreamReader = New System.IO.StreamReader(SunStartFile)
+        objStreamReader = New System.IO.StreamReader(strEphFile)
 
         Do Until objStreamReader.EndOfStream
             StartDegreesP = objStreamReader.ReadLine()
