@@ -195,7 +195,7 @@ Partial Public Class frmLuckyDays
                 objStreamReader = New StreamReader(strEphFile)                 'initialises the strFileSpec
                 ' The first line of each following year's file is read past and never used as a
                 ' day.
-                DateConvert = objStreamReader.ReadLine
+                objStreamReader.ReadLine()
 
             End If
 
