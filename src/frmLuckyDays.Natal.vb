@@ -19,29 +19,29 @@ Partial Public Class frmLuckyDays
         Dim Plu As Object = 0.0, PluAscs As Double
         Dim NatalRecord As String
         Dim objStreamReader As System.IO.StreamReader
-        Dim StartDegreesP, EndDegreesP As String
+        Dim StartLine, EndLine As String
 
-        Dim SunStartDegrees, SunEndDegrees As String
-        Dim SunStartMinutes, SunEndMinutes As Double
+        Dim StartSign, EndSign As String
+        Dim StartPos, EndPos As Double
 
         Dim strCentury, BDayDate As String
 
-        Dim SunDeg, MooDeg, MerDeg, VenDeg, MarDeg As String
-        Dim JupDeg, SatDeg, UraDeg, NepDeg, PluDeg As String
+        Dim SunSign, MooSign, MerSign, VenSign, MarSign As String
+        Dim JupSign, SatSign, UraSign, NepSign, PluSign As String
 
-        StartDegreesP = Space(78)
-        EndDegreesP = Space(78)
+        StartLine = Space(78)
+        EndLine = Space(78)
 
-        SunDeg = Space(2)
-        MooDeg = Space(2)
-        MerDeg = Space(2)
-        VenDeg = Space(2)
-        MarDeg = Space(2)
-        JupDeg = Space(2)
-        SatDeg = Space(2)
-        UraDeg = Space(2)
-        NepDeg = Space(2)
-        PluDeg = Space(2)
+        SunSign = Space(2)
+        MooSign = Space(2)
+        MerSign = Space(2)
+        VenSign = Space(2)
+        MarSign = Space(2)
+        JupSign = Space(2)
+        SatSign = Space(2)
+        UraSign = Space(2)
+        NepSign = Space(2)
+        PluSign = Space(2)
 
         'set start date
         On Error GoTo err_clres
@@ -81,8 +81,8 @@ Partial Public Class frmLuckyDays
         objStreamReader = New System.IO.StreamReader(strEphFile)
 
         Do Until objStreamReader.EndOfStream
-            StartDegreesP = objStreamReader.ReadLine()
-            If BDayDate = Strings.Left(StartDegreesP, 8) Then
+            StartLine = objStreamReader.ReadLine()
+            If BDayDate = Strings.Left(StartLine, 8) Then
                 Exit Do
             End If
         Loop
@@ -93,196 +93,193 @@ Partial Public Class frmLuckyDays
         ' date-format mismatch, and End quits the application.
         If objStreamReader.EndOfStream = True Then
             If DateAndTime.Day(CDate(BDayDate)) = 31 And Month(CDate(BDayDate)) = 12 Then
-                EndDegreesP = StartDegreesP
+                EndLine = StartLine
             Else
                 MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" & vbCrLf & "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf)
                 End
             End If
         Else
-            EndDegreesP = objStreamReader.ReadLine()
+            EndLine = objStreamReader.ReadLine()
             ' One blank line between the two days is skipped before the digit check.
-            If EndDegreesP = "" Then
-                EndDegreesP = objStreamReader.ReadLine()
+            If EndLine = "" Then
+                EndLine = objStreamReader.ReadLine()
             End If
             ' Lines whose second character is not a digit are skipped, so only a data line is
             ' taken as the next day. Running out of lines here ends the program.
-            Do While IsNumeric(EndDegreesP.Substring(1, 1)) = False
-                EndDegreesP = objStreamReader.ReadLine()
-                If EndDegreesP Is Nothing Then
+            Do While IsNumeric(EndLine.Substring(1, 1)) = False
+                EndLine = objStreamReader.ReadLine()
+                If EndLine Is Nothing Then
                     MsgBox("Please will you change your system date format to a more standard one to run this system." & vbCrLf & vbCrLf & "To do this, go to Start, Control Panel | Clock, Language and Region | Regional and Language Options | Customize this Format | Date | Short date format" & vbCrLf & "and enter either mm/dd/yyyy, m/d/yy or dd/mm/yyyy. Thanks!" & vbCrLf)
                     End
                 End If
             Loop
         End If
 
-        SunStartDegrees = Mid(StartDegreesP, 12, 2)
-        SunEndDegrees = Mid(EndDegreesP, 12, 2)
+        StartSign = Mid(StartLine, 12, 2)
+        EndSign = Mid(EndLine, 12, 2)
         ' Columns 10-11 hold the whole degrees within the sign, 12-13 the sign code and 14-15 the
-        ' arc-minutes. The factor *10/6/100 equals /60, so 15 degrees 30 minutes becomes 15.5. The
-        ' "Minutes" variables therefore hold decimal degrees, and the "Degrees" variables hold the
-        ' sign code.
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 10, 2))) + Int(CDbl(Mid(StartDegreesP, 14, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 10, 2))) + Int(CDbl(Mid(EndDegreesP, 14, 2))) * 10 / 6 / 100
-        Sun = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        ' arc-minutes. The factor *10/6/100 equals /60, so 15 degrees 30 minutes becomes 15.5.
+        StartPos = Int(CDbl(Mid(StartLine, 10, 2))) + Int(CDbl(Mid(StartLine, 14, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 10, 2))) + Int(CDbl(Mid(EndLine, 14, 2))) * 10 / 6 / 100
+        Sun = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         ' A negative interpolated result is brought back into the 0-30 range by adding 30, and the
         ' end-of-day sign code is taken back one sign by ReduceSign.
         If Sun < 0 Then
             Sun = 30 + Sun
-            SunEndDegrees = ReduceSign(SunEndDegrees)
+            EndSign = ReduceSign(EndSign)
         End If
         ' The Sun takes the end-of-day sign whenever the two days' sign codes differ.
-        If SunStartDegrees = SunEndDegrees Then
-            SunDeg = SunStartDegrees
-            SunAscs = DegTot(SunDeg) + Sun
+        If StartSign = EndSign Then
+            SunSign = StartSign
+            SunAscs = DegTot(SunSign) + Sun
         Else
-            SunDeg = SunEndDegrees
-            SunAscs = DegTot(SunDeg) + Sun
+            SunSign = EndSign
+            SunAscs = DegTot(SunSign) + Sun
         End If
         '--------------------------------------------------------------
         'Set variables
 
-        SunStartDegrees = Mid(StartDegreesP, 19, 2)
+        StartSign = Mid(StartLine, 19, 2)
         ' Each later body sits 7 columns further right (Moon 17/19/21 through Pluto 73/75/77), so
-        ' a data line must be 78 characters long. The Sun variables are reused as scratch space
-        ' for every body.
-        SunEndDegrees = Mid(EndDegreesP, 19, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 17, 2))) + Int(CDbl(Mid(StartDegreesP, 21, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 17, 2))) + Int(CDbl(Mid(EndDegreesP, 21, 2))) * 10 / 6 / 100
-        Moo = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        ' a data line must be 78 characters long. The Start and End variables serve every body.
+        EndSign = Mid(EndLine, 19, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 17, 2))) + Int(CDbl(Mid(StartLine, 21, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 17, 2))) + Int(CDbl(Mid(EndLine, 21, 2))) * 10 / 6 / 100
+        Moo = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
 
         If Moo < 0 Then
             Moo = 30 + Moo
-            MooDeg = ReduceSign(SunEndDegrees)
+            MooSign = ReduceSign(EndSign)
         Else
-            MooDeg = SunStartDegrees
+            MooSign = StartSign
         End If
         ' The total is DegTot of the sign code plus the within-sign position.
-        MooAscs = DegTot(MooDeg) + Moo
+        MooAscs = DegTot(MooSign) + Moo
 
-        SunStartDegrees = Mid(StartDegreesP, 26, 2)
-        SunEndDegrees = Mid(EndDegreesP, 26, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 24, 2))) + Int(CDbl(Mid(StartDegreesP, 28, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 24, 2))) + Int(CDbl(Mid(EndDegreesP, 28, 2))) * 10 / 6 / 100
-        Mer = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        StartSign = Mid(StartLine, 26, 2)
+        EndSign = Mid(EndLine, 26, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 24, 2))) + Int(CDbl(Mid(StartLine, 28, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 24, 2))) + Int(CDbl(Mid(EndLine, 28, 2))) * 10 / 6 / 100
+        Mer = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Mer < 0 Then
             Mer = 30 + Mer
-            MerDeg = ReduceSign(SunEndDegrees)
+            MerSign = ReduceSign(EndSign)
         Else
-            MerDeg = SunStartDegrees
+            MerSign = StartSign
         End If
-        MerAscs = DegTot(MerDeg) + Mer
-        SunStartDegrees = Mid(StartDegreesP, 33, 2)
-        SunEndDegrees = Mid(EndDegreesP, 33, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 31, 2))) + Int(CDbl(Mid(StartDegreesP, 35, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 31, 2))) + Int(CDbl(Mid(EndDegreesP, 35, 2))) * 10 / 6 / 100
-        Ven = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        MerAscs = DegTot(MerSign) + Mer
+        StartSign = Mid(StartLine, 33, 2)
+        EndSign = Mid(EndLine, 33, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 31, 2))) + Int(CDbl(Mid(StartLine, 35, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 31, 2))) + Int(CDbl(Mid(EndLine, 35, 2))) * 10 / 6 / 100
+        Ven = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Ven < 0 Then
             Ven = 30 + Ven
-            VenDeg = ReduceSign(SunEndDegrees)
+            VenSign = ReduceSign(EndSign)
         Else
-            VenDeg = SunStartDegrees
+            VenSign = StartSign
         End If
-        VenAscs = DegTot(VenDeg) + Ven
-        SunStartDegrees = Mid(StartDegreesP, 40, 2)
-        SunEndDegrees = Mid(EndDegreesP, 40, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 38, 2))) + Int(CDbl(Mid(StartDegreesP, 42, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 38, 2))) + Int(CDbl(Mid(EndDegreesP, 42, 2))) * 10 / 6 / 100
-        Mar = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        VenAscs = DegTot(VenSign) + Ven
+        StartSign = Mid(StartLine, 40, 2)
+        EndSign = Mid(EndLine, 40, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 38, 2))) + Int(CDbl(Mid(StartLine, 42, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 38, 2))) + Int(CDbl(Mid(EndLine, 42, 2))) * 10 / 6 / 100
+        Mar = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
 
         If Mar < 0 Then
             Mar = 30 + Mar
-            MarDeg = ReduceSign(SunEndDegrees)
+            MarSign = ReduceSign(EndSign)
         Else
-            MarDeg = SunStartDegrees
+            MarSign = StartSign
         End If
 
-        MarAscs = DegTot(MarDeg) + Mar
+        MarAscs = DegTot(MarSign) + Mar
 
-        SunStartDegrees = Mid(StartDegreesP, 47, 2)
-        SunEndDegrees = Mid(EndDegreesP, 47, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 45, 2))) + Int(CDbl(Mid(StartDegreesP, 49, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 45, 2))) + Int(CDbl(Mid(EndDegreesP, 49, 2))) * 10 / 6 / 100
-        Jup = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        StartSign = Mid(StartLine, 47, 2)
+        EndSign = Mid(EndLine, 47, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 45, 2))) + Int(CDbl(Mid(StartLine, 49, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 45, 2))) + Int(CDbl(Mid(EndLine, 49, 2))) * 10 / 6 / 100
+        Jup = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Jup < 0 Then
             Jup = 30 + Jup
-            JupDeg = ReduceSign(SunEndDegrees)
+            JupSign = ReduceSign(EndSign)
         Else
-            JupDeg = SunStartDegrees
+            JupSign = StartSign
         End If
 
-        JupAscs = DegTot(JupDeg) + Jup
+        JupAscs = DegTot(JupSign) + Jup
 
-        SunStartDegrees = Mid(StartDegreesP, 54, 2)
-        SunEndDegrees = Mid(EndDegreesP, 54, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 52, 2))) + Int(CDbl(Mid(StartDegreesP, 56, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 52, 2))) + Int(CDbl(Mid(EndDegreesP, 56, 2))) * 10 / 6 / 100
-        Sat = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        StartSign = Mid(StartLine, 54, 2)
+        EndSign = Mid(EndLine, 54, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 52, 2))) + Int(CDbl(Mid(StartLine, 56, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 52, 2))) + Int(CDbl(Mid(EndLine, 56, 2))) * 10 / 6 / 100
+        Sat = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Sat < 0 Then
             Sat = 30 + Sat
-            SatDeg = ReduceSign(SunEndDegrees)
+            SatSign = ReduceSign(EndSign)
         Else
-            SatDeg = SunStartDegrees
+            SatSign = StartSign
         End If
 
-        SatAscs = DegTot(SatDeg) + Sat
+        SatAscs = DegTot(SatSign) + Sat
 
-        SunStartDegrees = Mid(StartDegreesP, 61, 2)
-        SunEndDegrees = Mid(EndDegreesP, 61, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 59, 2))) + Int(CDbl(Mid(StartDegreesP, 63, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 59, 2))) + Int(CDbl(Mid(EndDegreesP, 63, 2))) * 10 / 6 / 100
-        Ura = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        StartSign = Mid(StartLine, 61, 2)
+        EndSign = Mid(EndLine, 61, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 59, 2))) + Int(CDbl(Mid(StartLine, 63, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 59, 2))) + Int(CDbl(Mid(EndLine, 63, 2))) * 10 / 6 / 100
+        Ura = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Ura < 0 Then
             Ura = 30 + Ura
-            UraDeg = ReduceSign(SunEndDegrees)
+            UraSign = ReduceSign(EndSign)
         Else
-            UraDeg = SunStartDegrees
+            UraSign = StartSign
         End If
 
-        UraAscs = DegTot(UraDeg) + Ura
+        UraAscs = DegTot(UraSign) + Ura
 
-        SunStartDegrees = Mid(StartDegreesP, 68, 2)
-        SunEndDegrees = Mid(EndDegreesP, 68, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 66, 2))) + Int(CDbl(Mid(StartDegreesP, 70, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 66, 2))) + Int(CDbl(Mid(EndDegreesP, 70, 2))) * 10 / 6 / 100
-        Nep = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        StartSign = Mid(StartLine, 68, 2)
+        EndSign = Mid(EndLine, 68, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 66, 2))) + Int(CDbl(Mid(StartLine, 70, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 66, 2))) + Int(CDbl(Mid(EndLine, 70, 2))) * 10 / 6 / 100
+        Nep = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Nep < 0 Then
             Nep = 30 + Nep
-            NepDeg = ReduceSign(SunEndDegrees)
+            NepSign = ReduceSign(EndSign)
         Else
-            NepDeg = SunStartDegrees
+            NepSign = StartSign
         End If
 
-        NepAscs = DegTot(NepDeg) + Nep
-        SunStartDegrees = Mid(StartDegreesP, 75, 2)
-        SunEndDegrees = Mid(EndDegreesP, 75, 2)
-        SunStartMinutes = Int(CDbl(Mid(StartDegreesP, 73, 2))) + Int(CDbl(Mid(StartDegreesP, 77, 2))) * 10 / 6 / 100
-        SunEndMinutes = Int(CDbl(Mid(EndDegreesP, 73, 2))) + Int(CDbl(Mid(EndDegreesP, 77, 2))) * 10 / 6 / 100
-        Plu = GMTvar(SunStartDegrees, SunEndDegrees, SunStartMinutes, SunEndMinutes, sngGMTBirthPercent)
+        NepAscs = DegTot(NepSign) + Nep
+        StartSign = Mid(StartLine, 75, 2)
+        EndSign = Mid(EndLine, 75, 2)
+        StartPos = Int(CDbl(Mid(StartLine, 73, 2))) + Int(CDbl(Mid(StartLine, 77, 2))) * 10 / 6 / 100
+        EndPos = Int(CDbl(Mid(EndLine, 73, 2))) + Int(CDbl(Mid(EndLine, 77, 2))) * 10 / 6 / 100
+        Plu = GMTvar(StartSign, EndSign, StartPos, EndPos, sngGMTBirthPercent)
         If Plu < 0 Then
             Plu = 30 + Plu
-            PluDeg = ReduceSign(SunEndDegrees)
+            PluSign = ReduceSign(EndSign)
         Else
-            PluDeg = SunStartDegrees
+            PluSign = StartSign
         End If
 
-        PluAscs = DegTot(PluDeg) + Plu
+        PluAscs = DegTot(PluSign) + Plu
 
         'create file record
 
-        NatalRecord = Strings.Left(StartDegreesP, 8)
+        NatalRecord = Strings.Left(StartLine, 8)
         ' Each body adds a 17-character block: a 3-letter tag, the position as 000.00, the
         ' 2-character sign code and the total as 000.00. That gives 8 + 10 × 17 = 178 characters
         ' as long as every value stays below 1000.
-        NatalRecord = NatalRecord & "SUN" & Convert.ToDouble(Sun).ToString("000.00") & SunDeg & SunAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "MOO" & Convert.ToDouble(Moo).ToString("000.00") & MooDeg & MooAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "MER" & Convert.ToDouble(Mer).ToString("000.00") & MerDeg & MerAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "VEN" & Convert.ToDouble(Ven).ToString("000.00") & VenDeg & VenAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "MAR" & Convert.ToDouble(Mar).ToString("000.00") & MarDeg & MarAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "JUP" & Convert.ToDouble(Jup).ToString("000.00") & JupDeg & JupAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "SAT" & Convert.ToDouble(Sat).ToString("000.00") & SatDeg & SatAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "URA" & Convert.ToDouble(Ura).ToString("000.00") & UraDeg & UraAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "NEP" & Convert.ToDouble(Nep).ToString("000.00") & NepDeg & NepAscs.ToString("000.00")
-        NatalRecord = NatalRecord & "PLU" & Convert.ToDouble(Plu).ToString("000.00") & PluDeg & PluAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "SUN" & Convert.ToDouble(Sun).ToString("000.00") & SunSign & SunAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MOO" & Convert.ToDouble(Moo).ToString("000.00") & MooSign & MooAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MER" & Convert.ToDouble(Mer).ToString("000.00") & MerSign & MerAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "VEN" & Convert.ToDouble(Ven).ToString("000.00") & VenSign & VenAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "MAR" & Convert.ToDouble(Mar).ToString("000.00") & MarSign & MarAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "JUP" & Convert.ToDouble(Jup).ToString("000.00") & JupSign & JupAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "SAT" & Convert.ToDouble(Sat).ToString("000.00") & SatSign & SatAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "URA" & Convert.ToDouble(Ura).ToString("000.00") & UraSign & UraAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "NEP" & Convert.ToDouble(Nep).ToString("000.00") & NepSign & NepAscs.ToString("000.00")
+        NatalRecord = NatalRecord & "PLU" & Convert.ToDouble(Plu).ToString("000.00") & PluSign & PluAscs.ToString("000.00")
         objStreamReader.Close()
 
         NatalArr = NatalRecord
