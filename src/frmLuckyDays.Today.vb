@@ -32,7 +32,7 @@ Partial Public Class frmLuckyDays
 
 		Dim CheckDateToday As String = ""
 
-		Dim EphemerisFolder, RowDate, Part1, CutString1, CutString2 As String
+		Dim EphemerisFolder, RowDate, CutString1, CutString2 As String
 
 		Dim FirstPos, SecondPos As Double
 
@@ -80,15 +80,14 @@ Partial Public Class frmLuckyDays
 		If CheckDateToday.Substring(0, 5) = "12/31" Then
 			'change in year begins
 			srMyFile.Close()
-			Part1 = InputFile
-			If Part1.Substring(Part1.Length - 3, 1) = "9" Then
-				If Part1.Substring(Part1.Length - 4, 2) = "99" Then
-					InputFile = VB.Left(Part1, Part1.Length - 6) & "2000.N"
+			If InputFile.Substring(InputFile.Length - 3, 1) = "9" Then
+				If InputFile.Substring(InputFile.Length - 4, 2) = "99" Then
+					InputFile = VB.Left(InputFile, InputFile.Length - 6) & "2000.N"
 				Else
-					InputFile = VB.Left(Part1, Part1.Length - 4) & Trim(Str(Int(CDbl(Mid(Part1, Part1.Length - 3, 2))) + 1)) & ".N"
+					InputFile = VB.Left(InputFile, InputFile.Length - 4) & Trim(Str(Int(CDbl(Mid(InputFile, InputFile.Length - 3, 2))) + 1)) & ".N"
 				End If
 			Else
-				InputFile = VB.Left(Part1, Part1.Length - 3) & Trim(Str(Int(CDbl(Mid(Part1, Part1.Length - 2, 1))) + 1)) & ".N"
+				InputFile = VB.Left(InputFile, InputFile.Length - 3) & Trim(Str(Int(CDbl(Mid(InputFile, InputFile.Length - 2, 1))) + 1)) & ".N"
 			End If
 			srMyFile = New System.IO.StreamReader(InputFile)
 			' The first line of the new file is read and dropped before the next read.
@@ -105,9 +104,8 @@ Partial Public Class frmLuckyDays
 			Inrec2 = srMyFile.ReadLine()
 			' Running out of rows also moves on to the next year's file, the year going up by one.
 			If srMyFile.EndOfStream Then
-				Part1 = InputFile
 				srMyFile.Close()
-				InputFile = VB.Left(Part1, Part1.Length - 6) & Trim(Str(Int(CDbl(Mid(Part1, Part1.Length - 5, 4))) + 1)) & ".N"
+				InputFile = VB.Left(InputFile, InputFile.Length - 6) & Trim(Str(Int(CDbl(Mid(InputFile, InputFile.Length - 5, 4))) + 1)) & ".N"
 				srMyFile = New System.IO.StreamReader(InputFile)
 				Inrec2 = srMyFile.ReadLine()
 				Inrec2 = srMyFile.ReadLine()
