@@ -11,7 +11,7 @@ Partial Public Class frmLuckyDays
     Private Sub CalculateMoon()
         Dim g As Object
         Dim arg As Integer
-        Dim TimDiff As Double
+        Dim NextDegDiff As Double
         Dim XX As Integer
         Dim LunarDegreePrevious As Double
         Dim LunarDegreeFuture As Double
@@ -26,10 +26,10 @@ Partial Public Class frmLuckyDays
         Dim SignBuf As String = Space(2)
         Dim fnum As String
         Dim fnum2 As String
-        Dim RBuf3 As String = "  "
-        Dim RBuf4 As String = "  "
-        Dim RBuf5 As String = "  "
-        Dim RBuf6 As String = "  "
+        Dim LastAspect1 As String = "  "
+        Dim LastAspect2 As String = "  "
+        Dim LastAspect3 As String = "  "
+        Dim LastAspect4 As String = "  "
         Dim strPlanetName As String = ""
         Dim strAspectName As String = ""
         Dim LunArr As Object     ' array to store progressed moon data
@@ -249,14 +249,14 @@ Partial Public Class frmLuckyDays
         End If
 
         DegDiff = CurDegFut - CurDegPrev                'difference between previous and future positions
-        TimDiff = LunArr(arg + 2, 0) - CurDegFut        'difference between future and future +1 day
+        NextDegDiff = LunArr(arg + 2, 0) - CurDegFut        'difference between future and future +1 day
 
         ' ModifierFactor compares the next day's motion with this day's and halves the gap.
-        ' DegDiff 12 with TimDiff 15 gives 1 + 3/12/2 = 1.125, and TimDiff 9 gives 0.875.
-        If TimDiff > DegDiff Then                       'calculates the next serving time for the aspect
-            ModifierFactor = 1 + (TimDiff - DegDiff) / DegDiff / 2      'by pushing it forward towards the next serving
+        ' DegDiff 12 with NextDegDiff 15 gives 1 + 3/12/2 = 1.125, and NextDegDiff 9 gives 0.875.
+        If NextDegDiff > DegDiff Then                       'calculates the next serving time for the aspect
+            ModifierFactor = 1 + (NextDegDiff - DegDiff) / DegDiff / 2      'by pushing it forward towards the next serving
         Else
-            ModifierFactor = 1 - (DegDiff - TimDiff) / DegDiff / 2      'or pulling it back towards the previous serving
+            ModifierFactor = 1 - (DegDiff - NextDegDiff) / DegDiff / 2      'or pulling it back towards the previous serving
         End If
 
         'crude moon erection program
@@ -298,21 +298,21 @@ Partial Public Class frmLuckyDays
                     ' get write string
                     If strAspect <> "  " Then                                'if an aspect has occurred on this day
 
-                        ' RBuf3 to RBuf6 keep the last four distinct aspect and planet keys, such
-                        ' as "TRSUN". A repeat of the newest key is skipped quietly. A repeat of
-                        ' one of the three older keys skips this planet and goes on to the next.
-                        If strAspect & strNPlanet <> RBuf3 Then             'only if an aspect has not just occured
+                        ' LastAspect1 to LastAspect4 keep the last four distinct aspect and planet keys,
+                        ' such as "TRSUN". A repeat of the newest key is skipped quietly. A repeat of one of
+                        ' the three older keys skips this planet and goes on to the next.
+                        If strAspect & strNPlanet <> LastAspect1 Then             'only if an aspect has not just occured
 
-                            If strAspect & strNPlanet = RBuf6 Or strAspect & strNPlanet = RBuf5 Or strAspect & strNPlanet = RBuf4 Then
+                            If strAspect & strNPlanet = LastAspect4 Or strAspect & strNPlanet = LastAspect3 Or strAspect & strNPlanet = LastAspect2 Then
                                 x = x + 17
                                 Continue While          'don't recalculate aspect
                             End If
 
-                            RBuf6 = RBuf5           'changed to make sure that the code calculates every 3rd aspect
-                            RBuf5 = RBuf4           'dont ask me why, it just does
-                            RBuf4 = RBuf3
+                            LastAspect4 = LastAspect3           'changed to make sure that the code calculates every 3rd aspect
+                            LastAspect3 = LastAspect2           'dont ask me why, it just does
+                            LastAspect2 = LastAspect1
 
-                            RBuf3 = strAspect & strNPlanet      'stores the latest aspect
+                            LastAspect1 = strAspect & strNPlanet      'stores the latest aspect
                             Select Case strAspect
                                 Case "SX"
                                     strAspectName = "Sextile "
@@ -356,13 +356,13 @@ Partial Public Class frmLuckyDays
                             End Select
 
                             'has to account for the increasing distance between enactor and erecter 
-                            If TimDiff > DegDiff Then               'if the degree differential between successive days is greater...
-                                ModifierFactor = 1 + (TimDiff - DegDiff) / DegDiff / 2      'then only half of that difference excess is evenly
+                            If NextDegDiff > DegDiff Then               'if the degree differential between successive days is greater...
+                                ModifierFactor = 1 + (NextDegDiff - DegDiff) / DegDiff / 2      'then only half of that difference excess is evenly
                                 'shared between the aspect and the erecter (if the successive day differential degree-wise is twice that of the 
                                 'present aspect then the aspect starts two days earlier - similarly, ending two days later.  this results in 
                                 'an 'average' situation.  these extensions are also true for more extreme multipliers.
                             Else
-                                ModifierFactor = 1 - (DegDiff - TimDiff) / DegDiff / 2
+                                ModifierFactor = 1 - (DegDiff - NextDegDiff) / DegDiff / 2
                             End If
 
                             ' Values outside 0.5 to 1.5 are reset to 1 rather than clamped, so 1.6
@@ -399,7 +399,7 @@ Partial Public Class frmLuckyDays
                                  String.Format("{0:dd/MM/yyyy}", dtmErrectionDate) + "   " & GetEffect(strAspect, strNPlanet, arg) & vbCrLf
                             End If
 
-                        End If    'if (strAspect & strNPlanet <> RBuf3) then
+                        End If    'if (strAspect & strNPlanet <> LastAspect1) then
                     End If    'if (strAspect <> "  ") then
 
                     x = x + 17
@@ -420,11 +420,11 @@ Partial Public Class frmLuckyDays
             End If
 
             DegDiff = CurDegFut - CurDegPrev                'difference between previous and future positions
-            TimDiff = LunArr(arg + 2, 0) - CurDegFut        'difference between future and future +1 day
+            NextDegDiff = LunArr(arg + 2, 0) - CurDegFut        'difference between future and future +1 day
             ' Wrapping by 360 keeps the difference positive across 0 degrees, so 5 - 350 = -345
             ' becomes 15.
-            If TimDiff < 0 Then
-                TimDiff = 360 + TimDiff
+            If NextDegDiff < 0 Then
+                NextDegDiff = 360 + NextDegDiff
             End If
 
             ' One lunar day stands for one year, so each day row moves the base date on a year.
