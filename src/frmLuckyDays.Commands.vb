@@ -193,61 +193,61 @@ done:
     ''' </summary>
     Private Function GetEffect(ByVal Aspect, ByVal Planet, ByVal Age)
 
-        Dim tmpstr1 As String = "", tmpstr2 As String = ""
+        Dim strAspectText As String = "", strPlanetText As String = ""
 
 
         Select Case Aspect
-            Case "SX" : tmpstr1 = "Good fortune : "
-            Case "TR" : tmpstr1 = "Good fortune : "
-            Case "SQ" : tmpstr1 = "Difficulties : "
-            Case "OP" : tmpstr1 = "Difficulties : "
+            Case "SX" : strAspectText = "Good fortune : "
+            Case "TR" : strAspectText = "Good fortune : "
+            Case "SQ" : strAspectText = "Difficulties : "
+            Case "OP" : strAspectText = "Difficulties : "
             ' A conjunction counts as good fortune only for SUN, MOO, MER, VEN, JUP and URA. Every
             ' other planet gets "Difficulties".
-            Case "CO" : If Planet = "SUN" Or Planet = "MOO" Or Planet = "MER" Or Planet = "VEN" Or Planet = "JUP" Or Planet = "URA" Then tmpstr1 = "Good fortune : " Else tmpstr1 = "Difficulties : "
-            Case "S+" : tmpstr1 = "Good Fortune : "
-            Case "S-" : tmpstr1 = "Difficulties : "
-            Case "IN" : tmpstr1 = "Dilemma with : "
+            Case "CO" : If Planet = "SUN" Or Planet = "MOO" Or Planet = "MER" Or Planet = "VEN" Or Planet = "JUP" Or Planet = "URA" Then strAspectText = "Good fortune : " Else strAspectText = "Difficulties : "
+            Case "S+" : strAspectText = "Good Fortune : "
+            Case "S-" : strAspectText = "Difficulties : "
+            Case "IN" : strAspectText = "Dilemma with : "
 
         End Select
         ' An unknown aspect code shows a message box with that code. The result then holds only
         ' the planet text.
-        If tmpstr1 = "" Then MsgBox("Aspect = " & Aspect)
+        If strAspectText = "" Then MsgBox("Aspect = " & Aspect)
 
         Select Case Planet
-            Case "SUN" : tmpstr2 = "Personal issues, self-projection, ego, vitality "
-            Case "MOO" : tmpstr2 = "Emotional affairs, home environment, relationships "
-            Case "MER" : tmpstr2 = "Communications, discussions, contracts, transport "
-            Case "VEN" : tmpstr2 = "Love, money, pleasure, friendships, harmony, women "
-            Case "MAR" : If Aspect = "OP" Or Aspect = "SQ" Or Aspect = "CO" Then tmpstr2 = "Work, sports, machinery, accidents, problems with men" Else tmpstr2 = "Work, physical activites, sports, machinery, men"
-            Case "JUP" : tmpstr2 = "Expansion, success, business matters, legal issues "
+            Case "SUN" : strPlanetText = "Personal issues, self-projection, ego, vitality "
+            Case "MOO" : strPlanetText = "Emotional affairs, home environment, relationships "
+            Case "MER" : strPlanetText = "Communications, discussions, contracts, transport "
+            Case "VEN" : strPlanetText = "Love, money, pleasure, friendships, harmony, women "
+            Case "MAR" : If Aspect = "OP" Or Aspect = "SQ" Or Aspect = "CO" Then strPlanetText = "Work, sports, machinery, accidents, problems with men" Else strPlanetText = "Work, physical activites, sports, machinery, men"
+            Case "JUP" : strPlanetText = "Expansion, success, business matters, legal issues "
             ' For SAT, CO, SQ and OP count as hard aspects, and the text depends on the age band.
             ' For example, a hard aspect at age 20 falls in the "< 25" band. Each GoTo skips the
             ' later, wider bands.
             Case "SAT" : If Aspect = "CO" Or Aspect = "SQ" Or Aspect = "OP" Then
-                    If Age < 7 Then tmpstr2 = "Home environment, general circumstances, father figure " : GoTo done
-                    If Age < 12 Then tmpstr2 = "Home environment, father figure, teachers, school " : GoTo done
-                    If Age < 19 Then tmpstr2 = "Home/school environment, father figure, authority, police " : GoTo done
-                    If Age < 25 Then tmpstr2 = "Career, status, authority figures, limiting circumstances " : GoTo done
-                    If Age < 31 Then tmpstr2 = "Relationship circumstances, career, status, authorities " : GoTo done
-                    If Age < 41 Then tmpstr2 = "Career, status, authority figures, limiting circumstances " : GoTo done
-                    If Age < 44 Then tmpstr2 = "Mid-life changes, relationships, career re-orientation " : GoTo done
-                    tmpstr2 = "Career, status, authority figures, general circumstances "
+                    If Age < 7 Then strPlanetText = "Home environment, general circumstances, father figure " : GoTo done
+                    If Age < 12 Then strPlanetText = "Home environment, father figure, teachers, school " : GoTo done
+                    If Age < 19 Then strPlanetText = "Home/school environment, father figure, authority, police " : GoTo done
+                    If Age < 25 Then strPlanetText = "Career, status, authority figures, limiting circumstances " : GoTo done
+                    If Age < 31 Then strPlanetText = "Relationship circumstances, career, status, authorities " : GoTo done
+                    If Age < 41 Then strPlanetText = "Career, status, authority figures, limiting circumstances " : GoTo done
+                    If Age < 44 Then strPlanetText = "Mid-life changes, relationships, career re-orientation " : GoTo done
+                    strPlanetText = "Career, status, authority figures, general circumstances "
                 Else
-                    If Age < 7 Then tmpstr2 = "Home environment, general circumstances, father figure" : GoTo done
-                    If Age < 12 Then tmpstr2 = "Home environment, father figure, school, teachers" : GoTo done
-                    If Age < 19 Then tmpstr2 = "Home environment, father figure, authority figures " : GoTo done
-                    If Age < 28 Then tmpstr2 = "Employment, career, status, home, authority figures " : GoTo done
-                    If Age < 31 Then tmpstr2 = "Improvements in status, career, home circumstances " : GoTo done
-                    tmpstr2 = "Status, career, home, support from authority figures "
+                    If Age < 7 Then strPlanetText = "Home environment, general circumstances, father figure" : GoTo done
+                    If Age < 12 Then strPlanetText = "Home environment, father figure, school, teachers" : GoTo done
+                    If Age < 19 Then strPlanetText = "Home environment, father figure, authority figures " : GoTo done
+                    If Age < 28 Then strPlanetText = "Employment, career, status, home, authority figures " : GoTo done
+                    If Age < 31 Then strPlanetText = "Improvements in status, career, home circumstances " : GoTo done
+                    strPlanetText = "Status, career, home, support from authority figures "
                 End If
 ' This label sits inside Case "SAT", so the jump leads straight to End Select.
 done:
-            Case "URA" : If Aspect = "OP" Or Aspect = "SQ" Or Aspect = "S-" Then tmpstr2 = "Sudden, unexpected or unusual disruption or change " Else tmpstr2 = "New developments, sudden, unexpected fortunate events "
-            Case "NEP" : If Aspect = "SX" Or Aspect = "TR" Or Aspect = "S+" Then tmpstr2 = "Spirituality, sense of purpose, aesthetics, compassion " Else tmpstr2 = "Loss of focus, possible misrepresentation or deception "
-            Case "PLU" : If Aspect = "SX" Or Aspect = "TR" Or Aspect = "S+" Then tmpstr2 = "Fortunate power issues, unconscious or hidden influences " Else tmpstr2 = "Power issues, difficult unconscious or hidden influences "
+            Case "URA" : If Aspect = "OP" Or Aspect = "SQ" Or Aspect = "S-" Then strPlanetText = "Sudden, unexpected or unusual disruption or change " Else strPlanetText = "New developments, sudden, unexpected fortunate events "
+            Case "NEP" : If Aspect = "SX" Or Aspect = "TR" Or Aspect = "S+" Then strPlanetText = "Spirituality, sense of purpose, aesthetics, compassion " Else strPlanetText = "Loss of focus, possible misrepresentation or deception "
+            Case "PLU" : If Aspect = "SX" Or Aspect = "TR" Or Aspect = "S+" Then strPlanetText = "Fortunate power issues, unconscious or hidden influences " Else strPlanetText = "Power issues, difficult unconscious or hidden influences "
         End Select
-        ' An unknown planet code leaves the second part empty.
-        GetEffect = tmpstr1 & tmpstr2
+        ' An unknown planet code leaves strPlanetText empty.
+        GetEffect = strAspectText & strPlanetText
 
     End Function
 
