@@ -88,9 +88,9 @@ Public AnnualReturn As String
         If Left(strTime, 1) = "-" Then '***** is negative number 
             strTime = Mid(strTime, 2)
             IsNegative = True
-        Else '***** is negative number 
+        Else
             IsNegative = False
-        End If '***** is negative number 
+        End If
 
         ' Accepts ":" or "." with one- or two-digit hours. A leading separator means zero hours,
         ' e.g. ".45" gives 0.75.
